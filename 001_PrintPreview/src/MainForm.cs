@@ -533,9 +533,9 @@ public sealed class MainForm : System.Windows.Forms.Form
             // bool.Parse and int.Parse throw on a stored value they cannot read, and TimeIdlNUD
             // throws on a value outside 100..10000. Either way the catch stops the restore there,
             // and the controls after that point keep their designer defaults.
-            AutoResettingStartRB.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "IsAutoReset", "True"));
-            AutoResettingStopRB.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "IsAbsoluteRange", "False"));
-            TimeIdlNUD.Value = int.Parse(myDaGraph_IniValue.GetValue(this.Name, "Idle", "1000"));
+            AutoResettingStartRB.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "AutoResettingStartRB", "True"));
+            AutoResettingStopRB.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "AutoResettingStopRB", "False"));
+            TimeIdlNUD.Value = int.Parse(myDaGraph_IniValue.GetValue(this.Name, "TimeIdlNUD", "1000"));
             Type3DRb.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "Type3DRb", "True"));
             Type2DRb.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "Type2DRb", "False"));
             BWRb.Checked = bool.Parse(myDaGraph_IniValue.GetValue(this.Name, "BWRb", "True"));
@@ -1237,21 +1237,21 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.Information.Name = "Information";
         this.Information.Size = new System.Drawing.Size(178, 22);
         this.Information.Text = "バージョン情報(&A)...";
-        this.Information.Click += new System.EventHandler(this.GetManual);
+        this.Information.Click += new System.EventHandler(this.ShowVersionInformation);
         // 
         // Manual
         // 
         this.Manual.Name = "Manual";
         this.Manual.Size = new System.Drawing.Size(178, 22);
         this.Manual.Text = "取扱説明書(&M)";
-        this.Manual.Click += new System.EventHandler(this.GetWebSiteInfo);
+        this.Manual.Click += new System.EventHandler(this.GetManual);
         // 
         // WebSite
         // 
         this.WebSite.Name = "WebSite";
         this.WebSite.Size = new System.Drawing.Size(178, 22);
         this.WebSite.Text = "サポートWebサイト(&W)";
-        this.WebSite.Click += new System.EventHandler(this.ShowVersionInformation);
+        this.WebSite.Click += new System.EventHandler(this.GetWebSiteInfo);
         // 
         // MyDA_Settiing
         // 
@@ -1781,7 +1781,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.OpeModeLabel.BackColor = System.Drawing.SystemColors.Window;
         this.OpeModeLabel.Location = new System.Drawing.Point(8, 5);
         this.OpeModeLabel.Name = "OpeModeLabel";
-        this.OpeModeLabel.Size = new System.Drawing.Size(80, 12);
+        this.OpeModeLabel.Size = new System.Drawing.Size(80, 14);
         this.OpeModeLabel.TabIndex = 0;
         this.OpeModeLabel.Text = "..";
         this.OpeModeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;

@@ -1,0 +1,14 @@
+using System;
+using System.Windows.Forms;
+
+/// <summary>
+/// The start: runs the main window.
+/// </summary>
+internal static class Program
+{
+    [STAThread]
+    private static void Main()
+    {
+        Application.Run(new MainForm());
+    }
+}
