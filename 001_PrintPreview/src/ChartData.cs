@@ -373,8 +373,7 @@ public class ChartData : UserControl
             }
             for (int k = 0; k < areaInterval; k += itemLabelStep)
             {
-                string label = first + k < labels.Count ? labels[first + k] : (first + k).ToString();
-                g.DrawString(label, Font, text, X(k), plot.Bottom + 4, centred);
+                g.DrawString((first + k).ToString(), Font, text, X(k), plot.Bottom + 4, centred);
             }
         }
         using (Pen axis = new Pen(axisBackColor))

@@ -645,7 +645,7 @@ Partial Class MainForm
     Me.labelTextBox.BackColor = System.Drawing.SystemColors.Window
     Me.labelTextBox.Location = New System.Drawing.Point(8, 5)
     Me.labelTextBox.Name = "labelTextBox"
-    Me.labelTextBox.Size = New System.Drawing.Size(80, 12)
+    Me.labelTextBox.Size = New System.Drawing.Size(80, 14)
     Me.labelTextBox.TabIndex = 0
     Me.labelTextBox.Text = "1 / 1"
     Me.labelTextBox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

@@ -65,9 +65,9 @@ Public NotInheritable Class MainForm
       ' A missing or unparsable value ends the restore here, and the controls not yet restored
       ' keep their designer defaults. Setting a radio fires its handler, which pushes colours and
       ' ranges to the chart.
-      Me.radioDataAuto.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "", ""))
-      Me.radioDataManual.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "", ""))
-      Me.numericDataAutoInterval.Value = Integer.Parse(settings.ReadValue(Me.Name, "", ""))
+      Me.radioDataAuto.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "radioDataAuto", ""))
+      Me.radioDataManual.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "radioDataManual", ""))
+      Me.numericDataAutoInterval.Value = Integer.Parse(settings.ReadValue(Me.Name, "numericDataAutoInterval", ""))
       Me.radioCrossBorderTrue.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "radioCrossBorderTrue", ""))
       Me.radioCrossBorderFalse.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "radioCrossBorderFalse", ""))
       Me.radioColor1.Checked = Boolean.Parse(settings.ReadValue(Me.Name, "radioColor1", ""))
@@ -347,7 +347,7 @@ Public NotInheritable Class MainForm
   ' 表示位置の更新
   '----------------------------------------------------------------------------
   Private Sub UpdateDisplay()
-    Me.labelTextBox.Text = Me.vcg.CurrentPage.ToString() & "" & Me.vcg.PageCount.ToString()
+    Me.labelTextBox.Text = Me.vcg.CurrentPage.ToString() & " / " & Me.vcg.PageCount.ToString()
   End Sub
 
   '----------------------------------------------------------------------------
@@ -536,7 +536,7 @@ Public NotInheritable Class MainForm
   ' ヘルプ参照
   '----------------------------------------------------------------------------
   Private Sub menuHelpReadme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuHelpReadme.Click
-    Dim mainPath As String = System.Windows.Forms.Application.StartupPath & ""
+    Dim mainPath As String = System.Windows.Forms.Application.StartupPath & "\Help.pdf"
 
     If System.IO.File.Exists(mainPath) Then
       System.Diagnostics.Process.Start(mainPath)

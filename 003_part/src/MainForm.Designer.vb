@@ -724,7 +724,7 @@ Partial Class MainForm
         Me.label8.BackColor = System.Drawing.SystemColors.Window
         Me.label8.Location = New System.Drawing.Point(8, 5)
         Me.label8.Name = "label8"
-        Me.label8.Size = New System.Drawing.Size(80, 12)
+        Me.label8.Size = New System.Drawing.Size(80, 14)
         Me.label8.TabIndex = 0
         Me.label8.Text = "10 / 99999"
         Me.label8.TextAlign = System.Drawing.ContentAlignment.MiddleCenter

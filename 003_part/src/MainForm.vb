@@ -222,10 +222,90 @@ Public NotInheritable Class MainForm
         settings.WriteValue(Me.Name, "radioButton3", radioButton3.Checked.ToString())
     End Sub
 
+    ''' <summary>
+    ''' Reads the points of a file that SavePoints wrote. It is False for a file of another
+    ''' application or version, or one that cannot be read. Like the timer, the next point goes
+    ''' after the points read.
+    ''' </summary>
+    Private Function LoadPoints(ByVal fileName As String) As Boolean
+        Dim index As Integer = 0
+        _MainGraph.Reset(True)
+        Try
+            Dim document As New Xml.XmlDocument()
+            ' XmlReader.Create refuses a file with a DTD.
+            Using reader As Xml.XmlReader = Xml.XmlReader.Create(fileName)
+                document.Load(reader)
+            End Using
+            If document.SelectSingleNode("/DSAExchange/AppName").InnerText <> Application.ProductName OrElse document.SelectSingleNode("/DSAExchange/AppVersion").InnerText <> AppInfo.Version Then
+                Return False
+            End If
+            For Each node As Xml.XmlNode In document.SelectNodes("/DSAExchange/Data/Series")
+                ' A line is the point's data, a tab, then its percents: "A<tab>1.5,,-3".
+                Dim fields As String() = node.InnerText.Split(ControlChars.Tab)
+                Dim values As String() = fields(1).Split(","c)
+                If index = 0 AndAlso _MainGraph.Series < values.Length Then _MainGraph.Series = values.Length
+                For series As Integer = 0 To Math.Min(values.Length, _MainGraph.Series) - 1
+                    If values(series) <> String.Empty Then _MainGraph.Set_Percent(index, series, Single.Parse(values(series)), False)
+                Next series
+                _MainGraph.Set_Data(index, fields(0), False)
+                index += 1
+            Next node
+            Return True
+        Catch ex As Exception
+            Return False
+        Finally
+            _MainGraph.PrepareGraph()
+            current_index = index
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Writes the points below current_index in the layout that LoadPoints reads; an unset percent
+    ''' is an empty field.
+    ''' </summary>
+    Private Function SavePoints(ByVal fileName As String) As Boolean
+        Try
+            Using writer As New Xml.XmlTextWriter(fileName, System.Text.Encoding.UTF8)
+                writer.Formatting = Xml.Formatting.Indented
+                writer.WriteStartDocument()
+                writer.WriteStartElement("DSAExchange")
+                writer.WriteElementString("AppName", Application.ProductName)
+                writer.WriteElementString("AppVersion", AppInfo.Version)
+                writer.WriteStartElement("Data")
+                For index As Integer = 0 To current_index - 1
+                    Dim values(_MainGraph.Series - 1) As String
+                    For series As Integer = 0 To _MainGraph.Series - 1
+                        Dim value As Single = _MainGraph.Get_Percent(index, series)
+                        values(series) = If(Single.IsNaN(value), String.Empty, value.ToString())
+                    Next series
+                    writer.WriteElementString("Series", _MainGraph.Get_Data(index) & ControlChars.Tab & String.Join(",", values))
+                Next index
+                writer.WriteEndDocument()
+            End Using
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
     Private Sub menuFileOpen_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileOpen.Click
+        Dim fileName As String = FilePicker.GetFileNameForImport(String.Empty, String.Empty, String.Empty, String.Empty)
+        Me.Update()
+        If fileName <> String.Empty Then
+            Dim loaded As Boolean = LoadPoints(fileName)
+            ShowPosition()
+            If Not loaded Then
+                MessageBox.Show("The file is broken or not valid.", TextDecoder.Decode(-1203084288), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+        End If
     End Sub
 
     Private Sub menuFileSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileSave.Click
+        Dim fileName As String = FilePicker.GetFileNameForExport(String.Empty, String.Empty, String.Empty, String.Empty)
+        Me.Update()
+        If fileName <> String.Empty AndAlso Not SavePoints(fileName) Then
+            MessageBox.Show("The file could not be saved.", TextDecoder.Decode(-1203084288), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
     End Sub
 
     Private Sub menuFileExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuFileExit.Click
@@ -296,6 +376,14 @@ Public NotInheritable Class MainForm
     End Sub
 
     Private Sub buttonPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonPreview.Click
+        ' The first choice of groupBox6 opens the table, the second a graph of every point.
+        If radioButton4.Checked Then
+            Dim table As New TableViewForm(_MainGraph.ChartData)
+            table.Show()
+        Else
+            Dim graph As New GraphViewForm(_MainGraph.ChartData)
+            graph.Show()
+        End If
     End Sub
 
     Private Sub buttonSet_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonSet.Click
