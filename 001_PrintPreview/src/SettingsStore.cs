@@ -1,6 +1,5 @@
 using System.Collections.Generic;
 using System.IO;
-using System.Windows.Forms;
 
 /// <summary>
 /// Options kept between runs in an INI-style file beside the program: "[section]" lines, each
@@ -9,7 +8,7 @@ using System.Windows.Forms;
 /// </summary>
 public sealed class SettingsStore
 {
-    private readonly string filePath = Path.ChangeExtension(Application.ExecutablePath, ".ini");
+    private readonly string filePath = Path.ChangeExtension(typeof(SettingsStore).Assembly.Location, ".ini");
 
     /// <summary>
     /// The value stored for key in section, or defaultValue when there is none.

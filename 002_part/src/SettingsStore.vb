@@ -5,7 +5,7 @@
 ''' </summary>
 Public NotInheritable Class SettingsStore
 
-  Private ReadOnly filePath As String = System.IO.Path.ChangeExtension(Application.ExecutablePath, ".ini")
+  Private ReadOnly filePath As String = System.IO.Path.ChangeExtension(GetType(SettingsStore).Assembly.Location, ".ini")
 
   ' The value stored for key in section, or defaultValue when there is none.
   Public Function ReadValue(ByVal section As String, ByVal key As String, ByVal defaultValue As String) As String
