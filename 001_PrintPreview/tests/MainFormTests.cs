@@ -38,20 +38,29 @@ public class MainFormTests : IDisposable
     private static MainForm Start(DialogResult answer)
     {
         MainForm started = new MainForm();
+        Answer(answer);
+        started.Show();
+        return started;
+    }
+
+    // Closes the next dialog that opens with answer, and names it in the list returned.
+    private static List<Form> Answer(DialogResult answer)
+    {
+        List<Form> answered = new List<Form>();
         Timer timer = new Timer();
         timer.Interval = 20;
         timer.Tick += delegate
         {
-            Form question = Application.OpenForms.Cast<Form>().FirstOrDefault(open => open.Modal);
-            if (question != null)
+            Form dialog = Application.OpenForms.Cast<Form>().FirstOrDefault(open => open.Modal);
+            if (dialog != null)
             {
                 timer.Dispose();
-                question.DialogResult = answer;
+                answered.Add(dialog);
+                dialog.DialogResult = answer;
             }
         };
         timer.Start();
-        started.Show();
-        return started;
+        return answered;
     }
 
     private T Get<T>(string field)
@@ -272,5 +281,17 @@ public class MainFormTests : IDisposable
         Assert.Equal(3, table.Rows.Count);
         Assert.Equal(Chart.GetDataPointLabel(2), table.Rows[2].Cells[0].Value);
         Assert.Equal(Chart.GetDataPointValue(2, 1).ToString(), table.Rows[2].Cells[2].Value);
+    }
+
+    [Fact]
+    public void HelpShowsTheAboutDialogAndReportsAMissingManual()
+    {
+        List<Form> about = Answer(DialogResult.OK);
+        Get<ToolStripMenuItem>("Information").PerformClick();
+        Assert.Equal(AppInfo.ToolsName, Assert.IsType<AboutDialog>(about.Single()).Text);
+
+        List<Form> message = Answer(DialogResult.OK);
+        Get<ToolStripMenuItem>("Manual").PerformClick();
+        Assert.IsNotType<AboutDialog>(message.Single());
     }
 }
