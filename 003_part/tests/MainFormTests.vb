@@ -8,7 +8,6 @@
 Public Class MainFormTests
     Implements IDisposable
 
-    Private Shared ReadOnly SettingsPath As String = Path.ChangeExtension(GetType(SettingsStore).Assembly.Location, ".ini")
     Private ReadOnly dataPath As String = Path.GetTempFileName()
     Private form As MainForm
 
@@ -18,50 +17,16 @@ Public Class MainFormTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            open.Dispose()
-        Next
+        CloseAll()
         File.Delete(dataPath)
     End Sub
 
-    ' Shows a new main window, answering the question it asks at its start.
-    Private Shared Function Start(ByVal result As DialogResult) As MainForm
-        Dim started As New MainForm()
-        Answer(result)
-        started.Show()
-        Return started
-    End Function
-
-    ' Closes the next dialog that opens with result, and names it in the list returned.
-    Private Shared Function Answer(ByVal result As DialogResult) As List(Of Form)
-        Dim answered As New List(Of Form)()
-        Dim timer As New Timer()
-        timer.Interval = 20
-        AddHandler timer.Tick,
-            Sub()
-                Dim dialog As Form = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(open) open.Modal)
-                If dialog IsNot Nothing Then
-                    timer.Dispose()
-                    answered.Add(dialog)
-                    dialog.DialogResult = result
-                End If
-            End Sub
-        timer.Start()
-        Return answered
-    End Function
-
-    ' A control or value of the form; a WithEvents control is a property.
     Private Function Member(Of T)(ByVal name As String) As T
-        Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        Dim withEventsControl As PropertyInfo = GetType(MainForm).GetProperty(name, flags)
-        If withEventsControl IsNot Nothing Then
-            Return CType(withEventsControl.GetValue(form, Nothing), T)
-        End If
-        Return CType(GetType(MainForm).GetField(name, flags).GetValue(form), T)
+        Return FormDriver.Member(Of T)(form, name)
     End Function
 
     Private Function Run(ByVal method As String, ByVal ParamArray arguments As Object()) As Object
-        Return GetType(MainForm).GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, arguments)
+        Return FormDriver.Run(form, method, arguments)
     End Function
 
     Private Sub Click(ByVal handler As String)
