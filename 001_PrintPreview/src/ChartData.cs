@@ -347,17 +347,18 @@ public class ChartData : UserControl
             g.FillRectangle(back, plot);
         }
         int first = (position - 1) * areaInterval;
+        float span = axisHeight - dataPointSize;
         float X(int k) => plot.Left + k * (float)plot.Width / Math.Max(1, areaInterval - 1);
-        float Y(float v) => plot.Bottom - (v - dataPointSize) * plot.Height / (axisHeight - dataPointSize);
+        float Y(float v) => plot.Bottom - (v - dataPointSize) * plot.Height / span;
 
         using (Pen grid = new Pen(areaIntervalColor))
         using (Brush text = new SolidBrush(axisIntervalColor))
         {
-            for (int j = 0; j * valueGridStep <= axisHeight - dataPointSize + valueGridStep / 2; j++)
+            for (int j = 0; j * valueGridStep <= span + valueGridStep / 2; j++)
             {
                 g.DrawLine(grid, plot.Left, Y(dataPointSize + j * valueGridStep), plot.Right, Y(dataPointSize + j * valueGridStep));
             }
-            for (int j = 0; j * valueLabelStep <= axisHeight - dataPointSize + valueLabelStep / 2; j++)
+            for (int j = 0; j * valueLabelStep <= span + valueLabelStep / 2; j++)
             {
                 float v = dataPointSize + j * valueLabelStep;
                 g.DrawString(Math.Round(v, 4).ToString(), Font, text, 2, Y(v) - Font.Height / 2);

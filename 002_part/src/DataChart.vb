@@ -412,8 +412,8 @@ Public Class DataChart
     End Using
     Dim first As Integer = (Me.page - 1) * Me._maxItems
     Dim x As Func(Of Integer, Single) = Function(k) plot.Left + k * CSng(plot.Width) / Math.Max(1, Me._maxItems - 1)
-    Dim y As Func(Of Single, Single) = Function(v) plot.Bottom - (v - Me._minValue) * plot.Height / (Me._maxValue - Me._minValue)
     Dim span As Single = Me._maxValue - Me._minValue
+    Dim y As Func(Of Single, Single) = Function(v) plot.Bottom - (v - Me._minValue) * plot.Height / span
 
     Using grid As New Pen(Me._axisYIntervalColor), text As New SolidBrush(Me._axisYTextColor)
       Dim j As Integer = 0
