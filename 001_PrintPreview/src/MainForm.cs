@@ -46,9 +46,10 @@ public sealed class MainForm : System.Windows.Forms.Form
         // A file path was given.
         if (filePath != string.Empty)
         {
+            System.IO.FileStream fileStream = null;
             try
             {
-                System.IO.FileStream fileStream = new System.IO.FileStream(filePath, System.IO.FileMode.Open, System.IO.FileAccess.Read);
+                fileStream = new System.IO.FileStream(filePath, System.IO.FileMode.Open, System.IO.FileAccess.Read);
 
                 // Read XML file.
                 XmlTextReader xmlTextReader = new System.Xml.XmlTextReader(fileStream);
@@ -118,7 +119,7 @@ public sealed class MainForm : System.Windows.Forms.Form
                                         if ((k < val.Length) && (val[k] != string.Empty))
                                         {
                                             //Make the number the data points.
-                                            GraphPanel1.SetDataPoint(i, k, float.Parse(val[k]), false);
+                                            GraphPanel1.SetDataPoint(i, k, float.Parse(val[k], System.Globalization.CultureInfo.InvariantCulture), false);
                                         }
                                     }
                                     // Set the label of the row.
@@ -144,6 +145,14 @@ public sealed class MainForm : System.Windows.Forms.Form
             catch
             {
                 resultTrueFalse = false;
+            }
+            finally
+            {
+                // A row that throws skips the Close calls above.
+                if (fileStream != null)
+                {
+                    fileStream.Close();
+                }
             }
         }
         else
@@ -174,10 +183,10 @@ public sealed class MainForm : System.Windows.Forms.Form
         //If the file path was given:
         if (filePath != string.Empty)
         {
+            //Open the file.
+            FileStream fileStream = null;
             try
             {
-                //Open the file.
-                FileStream fileStream;
                 // FileMode.Create empties an existing file; CreateNew is used only when none
                 // exists, and it throws if one appears in between.
                 if (File.Exists(filePath))
@@ -218,7 +227,7 @@ public sealed class MainForm : System.Windows.Forms.Form
                         if (tempValue.Equals(float.NaN) == false)
                         {
                             //Make into strings.
-                            tempString = tempString + tempValue.ToString() + ",";
+                            tempString = tempString + tempValue.ToString(System.Globalization.CultureInfo.InvariantCulture) + ",";
                         }
                         else
                         {
@@ -241,6 +250,14 @@ public sealed class MainForm : System.Windows.Forms.Form
             catch
             {
                 resultTrueFalse = false;
+            }
+            finally
+            {
+                // A failed write skips the Close calls above.
+                if (fileStream != null)
+                {
+                    fileStream.Close();
+                }
             }
         }
         else
@@ -376,7 +393,7 @@ public sealed class MainForm : System.Windows.Forms.Form
                 // The step that crossed the border is reflected from the border itself. Example:
                 // yp 0.68 with XposNew 0.3 reaches 0.71, which is at or past 0.7, so it becomes
                 // 0.7 - 0.03 = 0.67.
-                yp = -0.7f + XposNew * 0.1f;
+                yp = -0.7f - XposNew * 0.1f;
             }
             else if (0.7f <= yp)
             {
@@ -385,7 +402,7 @@ public sealed class MainForm : System.Windows.Forms.Form
 
             if (xp <= -0.7f)
             {
-                xp = -0.7f + YposNew * 0.1f;
+                xp = -0.7f - YposNew * 0.1f;
             }
             else if (0.7f <= xp)
             {
@@ -394,7 +411,7 @@ public sealed class MainForm : System.Windows.Forms.Form
 
             if (zp <= -0.7f)
             {
-                zp = -0.7f + ZposNew * 0.1f;
+                zp = -0.7f - ZposNew * 0.1f;
             }
             else if (0.7f <= zp)
             {

@@ -1,6 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Drawing;
+using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Reflection;
@@ -17,6 +18,7 @@ public class MainFormTests : IDisposable
 {
     private static readonly string SettingsPath = Path.ChangeExtension(typeof(SettingsStore).Assembly.Location, ".ini");
     private readonly string dataPath = Path.GetTempFileName();
+    private readonly CultureInfo culture = CultureInfo.CurrentCulture;
     private MainForm form;
 
     public MainFormTests()
@@ -32,6 +34,7 @@ public class MainFormTests : IDisposable
             open.Dispose();
         }
         File.Delete(dataPath);
+        CultureInfo.CurrentCulture = culture;
     }
 
     // Shows a new main window, answering the question it asks at its start.
@@ -242,6 +245,8 @@ public class MainFormTests : IDisposable
         Click("LogPaletteClick");
         float first = Chart.GetDataPointValue(0, 2);
         string firstLabel = Chart.GetDataPointLabel(0);
+        // A culture whose decimal separator is the comma between values.
+        CultureInfo.CurrentCulture = new CultureInfo("de-DE");
 
         Assert.True((bool)Run("CreateMyFile", dataPath));
         Click("ResetModeResetBtnClick");

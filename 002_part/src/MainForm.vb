@@ -149,11 +149,12 @@ Public NotInheritable Class MainForm
     Me.vcg.ResetAllValues(True)
 
     If fileName <> String.Empty Then
+      Dim fs As System.IO.FileStream = Nothing
       Try
         Dim nodeValue As String
 
         ' 読込
-        Dim fs As New System.IO.FileStream( _
+        fs = New System.IO.FileStream( _
           fileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
         Dim reader As New System.Xml.XmlTextReader(fs)
         ' A file with a DTD makes Read throw, which ends in the Catch as a failed load.
@@ -213,7 +214,7 @@ Public NotInheritable Class MainForm
 
                   If seriesIndex < dataValues.Length AndAlso dataValues(seriesIndex) <> String.Empty Then
                     ' データがある場合のみファイルから読み込み
-                    Me.vcg.SetValue(itemIndex, seriesIndex, Single.Parse(dataValues(seriesIndex)), False)
+                    Me.vcg.SetValue(itemIndex, seriesIndex, Single.Parse(dataValues(seriesIndex), System.Globalization.CultureInfo.InvariantCulture), False)
                   End If
                 Next seriesIndex
 
@@ -240,6 +241,11 @@ Public NotInheritable Class MainForm
       Catch
         ' エラー発生
         result = False
+      Finally
+        ' A line that throws skips the Close calls above.
+        If fs IsNot Nothing Then
+          fs.Close()
+        End If
       End Try
     Else
       ' パスが無効です
@@ -265,10 +271,10 @@ Public NotInheritable Class MainForm
     If fileName <> String.Empty Then
       ' 書き込み
 
+      ' Create truncates an existing file. CreateNew throws if a file appeared in between, which
+      ' the Catch reports as a failed save.
+      Dim fs As System.IO.FileStream = Nothing
       Try
-        ' Create truncates an existing file. CreateNew throws if a file appeared in between, which
-        ' the Catch reports as a failed save.
-        Dim fs As System.IO.FileStream
 
         ' FileStreamオブジェクトを作成する
         If System.IO.File.Exists(fileName) Then
@@ -305,7 +311,7 @@ Public NotInheritable Class MainForm
             ' Equals is used because NaN = NaN is False, while Single.Equals treats NaN as equal
             ' to itself. An unset value is written as an empty field, which Load skips.
             If Not value.Equals(Single.NaN) Then
-              keyValue = keyValue & value.ToString() & ","
+              keyValue = keyValue & value.ToString(System.Globalization.CultureInfo.InvariantCulture) & ","
             Else
               keyValue += ","
             End If
@@ -330,6 +336,11 @@ Public NotInheritable Class MainForm
       Catch
         ' エラー発生
         result = False
+      Finally
+        ' A failed write skips the Close calls above.
+        If fs IsNot Nothing Then
+          fs.Close()
+        End If
       End Try
     Else
       ' パスが無効です
@@ -436,19 +447,19 @@ Public NotInheritable Class MainForm
       ' becomes 0.7 - 0.03 = 0.67. A value left over from the ±100 mode, such as 50, is pulled to
       ' about 0.7 on the first tick.
       If Me.random1 <= -0.7F Then
-        Me.random1 = -0.7F + delta1 * 0.1F
+        Me.random1 = -0.7F - delta1 * 0.1F
       ElseIf 0.7F <= Me.random1 Then
         Me.random1 = 0.7F - delta1 * 0.1F
       End If
 
       If Me.random2 <= -0.7F Then
-        Me.random2 = -0.7F + delta2 * 0.1F
+        Me.random2 = -0.7F - delta2 * 0.1F
       ElseIf 0.7F <= Me.random2 Then
         Me.random2 = 0.7F - delta2 * 0.1F
       End If
 
       If Me.random3 <= -0.7F Then
-        Me.random3 = -0.7F + delta3 * 0.1F
+        Me.random3 = -0.7F - delta3 * 0.1F
       ElseIf 0.7F <= Me.random3 Then
         Me.random3 = 0.7F - delta3 * 0.1F
       End If

@@ -8,6 +8,7 @@ Public Class MainFormTests
   Implements IDisposable
 
   Private ReadOnly dataPath As String = Path.GetTempFileName()
+  Private ReadOnly culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
   Private form As MainForm
 
   Public Sub New()
@@ -17,6 +18,7 @@ Public Class MainFormTests
 
   Public Sub Dispose() Implements IDisposable.Dispose
     CloseAll()
+    System.Globalization.CultureInfo.CurrentCulture = Me.culture
     File.Delete(Me.dataPath)
   End Sub
 
@@ -181,6 +183,8 @@ Public Class MainFormTests
     Me.Click("buttonSet_Click")
     Dim first As Single = Me.Chart.GetValue(0, 2)
     Dim firstText As String = Me.Chart.GetItemText(0)
+    ' A culture whose decimal separator is the comma between values.
+    System.Globalization.CultureInfo.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
 
     Assert.True(CBool(Me.Run("Save_TextData", Me.dataPath)))
     Me.Click("buttonReset_Click")

@@ -113,17 +113,17 @@ Public NotInheritable Class MainForm
             ' For example, 0.75 with dx 0.5 becomes 0.65. A leftover wide value such as 50 is
             ' pulled into this band in one tick.
             If lX_i1 <= -0.7F Then
-                lX_i1 = -0.7F + dx * 0.1F
+                lX_i1 = -0.7F - dx * 0.1F
             ElseIf 0.7F <= lX_i1 Then
                 lX_i1 = 0.7F - dx * 0.1F
             End If
             If lY_i1 <= -0.7F Then
-                lY_i1 = -0.7F + dy * 0.1F
+                lY_i1 = -0.7F - dy * 0.1F
             ElseIf 0.7F <= lY_i1 Then
                 lY_i1 = 0.7F - dy * 0.1F
             End If
             If lZ_i1 <= -0.7F Then
-                lZ_i1 = -0.7F + dz * 0.1F
+                lZ_i1 = -0.7F - dz * 0.1F
             ElseIf 0.7F <= lZ_i1 Then
                 lZ_i1 = 0.7F - dz * 0.1F
             End If
@@ -245,7 +245,7 @@ Public NotInheritable Class MainForm
                 Dim values As String() = fields(1).Split(","c)
                 If index = 0 AndAlso _MainGraph.Series < values.Length Then _MainGraph.Series = values.Length
                 For series As Integer = 0 To Math.Min(values.Length, _MainGraph.Series) - 1
-                    If values(series) <> String.Empty Then _MainGraph.Set_Percent(index, series, Single.Parse(values(series)), False)
+                    If values(series) <> String.Empty Then _MainGraph.Set_Percent(index, series, Single.Parse(values(series), Globalization.CultureInfo.InvariantCulture), False)
                 Next series
                 _MainGraph.Set_Data(index, fields(0), False)
                 index += 1
@@ -276,7 +276,7 @@ Public NotInheritable Class MainForm
                     Dim values(_MainGraph.Series - 1) As String
                     For series As Integer = 0 To _MainGraph.Series - 1
                         Dim value As Single = _MainGraph.Get_Percent(index, series)
-                        values(series) = If(Single.IsNaN(value), String.Empty, value.ToString())
+                        values(series) = If(Single.IsNaN(value), String.Empty, value.ToString(Globalization.CultureInfo.InvariantCulture))
                     Next series
                     writer.WriteElementString("Series", _MainGraph.Get_Data(index) & ControlChars.Tab & String.Join(",", values))
                 Next index

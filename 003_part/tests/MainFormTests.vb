@@ -9,6 +9,7 @@ Public Class MainFormTests
     Implements IDisposable
 
     Private ReadOnly dataPath As String = Path.GetTempFileName()
+    Private ReadOnly culture As System.Globalization.CultureInfo = System.Globalization.CultureInfo.CurrentCulture
     Private form As MainForm
 
     Public Sub New()
@@ -18,6 +19,7 @@ Public Class MainFormTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAll()
+        System.Globalization.CultureInfo.CurrentCulture = Me.culture
         File.Delete(dataPath)
     End Sub
 
@@ -184,6 +186,8 @@ Public Class MainFormTests
         Click("buttonSet_Click")
         Dim first As Single = Chart.Get_Percent(0, 2)
         Dim firstData As String = Chart.Get_Data(0)
+        ' A culture whose decimal separator is the comma between values.
+        System.Globalization.CultureInfo.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
 
         Assert.True(CBool(Run("SavePoints", dataPath)))
         Click("buttonReset_Click")
