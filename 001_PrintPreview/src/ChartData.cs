@@ -21,22 +21,22 @@ public class ChartData : UserControl
     private int position = 1;
 
     // The defaults are those of the options that the main window starts with.
-    private float axisHeight = 100;
-    private float dataPointSize = -100;
+    private float maxValue = 100;
+    private float minValue = -100;
     private float valueGridStep = 20;
     private float valueLabelStep = 20;
-    private int areaInterval = 100;
-    private int itemGridStep = 10;
-    private int itemLabelStep = 10;
+    private int pointsPerPage = 100;
+    private int pointGridStep = 10;
+    private int pointLabelStep = 10;
     private bool dashedAxisLine = true;
     private Color backColor = Color.White;
     private Color marginalColor = Color.White;
-    private Color axisBackColor = Color.Black;
-    private Color axisTextColor = Color.Black;
-    private Color axisIntervalColor = Color.Gray;
-    private Color axisObserverColor = Color.Gray;
-    private Color areaIntervalColor = Color.LightGray;
-    private Color areaObserverColor = Color.LightGray;
+    private Color axisLineColor = Color.Black;
+    private Color legendTextColor = Color.Black;
+    private Color valueLabelColor = Color.Gray;
+    private Color pointLabelColor = Color.Gray;
+    private Color valueGridColor = Color.LightGray;
+    private Color pointGridColor = Color.LightGray;
 
     public ChartData()
     {
@@ -124,41 +124,41 @@ public class ChartData : UserControl
 
     public void MoveToFirst(bool redraw)
     {
-        SetDisplayPosition(1, redraw);
+        SetCurrentPage(1, redraw);
     }
 
     public void MoveBackward(bool redraw)
     {
-        SetDisplayPosition(position - 1, redraw);
+        SetCurrentPage(position - 1, redraw);
     }
 
     public void MoveForward(bool redraw)
     {
-        SetDisplayPosition(position + 1, redraw);
+        SetCurrentPage(position + 1, redraw);
     }
 
     // Moves to the last page, where the newest point is.
-    public void AutoResettingAxes(bool redraw)
+    public void MoveToLast(bool redraw)
     {
-        SetDisplayPosition(GetDataPointCount(), redraw);
+        SetCurrentPage(GetPageCount(), redraw);
     }
 
     // Shows the given page, kept between 1 and the page count.
-    public void SetDisplayPosition(int page, bool redraw)
+    public void SetCurrentPage(int page, bool redraw)
     {
-        position = Math.Max(1, Math.Min(page, GetDataPointCount()));
+        position = Math.Max(1, Math.Min(page, GetPageCount()));
         Redraw(redraw);
     }
 
-    public int GetDisplayPosition()
+    public int GetCurrentPage()
     {
         return position;
     }
 
     // The number of pages, at least 1.
-    public int GetDataPointCount()
+    public int GetPageCount()
     {
-        return Math.Max(1, (labels.Count + areaInterval - 1) / areaInterval);
+        return Math.Max(1, (labels.Count + pointsPerPage - 1) / pointsPerPage);
     }
 
     public void SetUseDashedAxisLine(bool value)
@@ -168,51 +168,51 @@ public class ChartData : UserControl
     }
 
     // The value at the top of the plot.
-    public void SetAxisHeight(float value)
+    public void SetMaxValue(float value)
     {
-        axisHeight = value;
+        maxValue = value;
         Invalidate();
     }
 
     // The value at the bottom of the plot.
-    public void SetDataPointSize(float value)
+    public void SetMinValue(float value)
     {
-        dataPointSize = value;
+        minValue = value;
         Invalidate();
     }
 
     // The value step between grid lines.
-    public void AutoResettingAxesHeightOffset(float value)
+    public void SetValueGridStep(float value)
     {
         valueGridStep = value;
         Invalidate();
     }
 
     // The value step between value labels.
-    public void AutoResettingDataPointsHeightOffset(float value)
+    public void SetValueLabelStep(float value)
     {
         valueLabelStep = value;
         Invalidate();
     }
 
     // The number of points on a page. The page shown is not changed.
-    public void SetAreaInterval(int value)
+    public void SetPointsPerPage(int value)
     {
-        areaInterval = value;
+        pointsPerPage = value;
         Invalidate();
     }
 
     // The point step between grid lines.
-    public void SetAxisInterval(int value)
+    public void SetPointGridStep(int value)
     {
-        itemGridStep = value;
+        pointGridStep = value;
         Invalidate();
     }
 
     // The point step between point labels.
-    public void SetCrossingScreenJumpDistance(int value)
+    public void SetPointLabelStep(int value)
     {
-        itemLabelStep = value;
+        pointLabelStep = value;
         Invalidate();
     }
 
@@ -231,44 +231,44 @@ public class ChartData : UserControl
     }
 
     // The axis lines round the plot.
-    public void SetAxisBackColor(Color color)
+    public void SetAxisLineColor(Color color)
     {
-        axisBackColor = color;
+        axisLineColor = color;
         Invalidate();
     }
 
     // The legend text.
-    public void SetAxisTextColor(Color color)
+    public void SetLegendTextColor(Color color)
     {
-        axisTextColor = color;
+        legendTextColor = color;
         Invalidate();
     }
 
     // The value labels.
-    public void SetAxisIntervalColor(Color color)
+    public void SetValueLabelColor(Color color)
     {
-        axisIntervalColor = color;
+        valueLabelColor = color;
         Invalidate();
     }
 
     // The point labels.
-    public void SetAxisObserverColor(Color color)
+    public void SetPointLabelColor(Color color)
     {
-        axisObserverColor = color;
+        pointLabelColor = color;
         Invalidate();
     }
 
     // The value grid lines.
-    public void SetAreaIntervalColor(Color color)
+    public void SetValueGridColor(Color color)
     {
-        areaIntervalColor = color;
+        valueGridColor = color;
         Invalidate();
     }
 
     // The point grid lines.
-    public void SetAreaObserverColor(Color color)
+    public void SetPointGridColor(Color color)
     {
-        areaObserverColor = color;
+        pointGridColor = color;
         Invalidate();
     }
 
@@ -287,22 +287,22 @@ public class ChartData : UserControl
         {
             copy.values.Add((float[])point.Clone());
         }
-        copy.axisHeight = axisHeight;
-        copy.dataPointSize = dataPointSize;
+        copy.maxValue = maxValue;
+        copy.minValue = minValue;
         copy.valueGridStep = valueGridStep;
         copy.valueLabelStep = valueLabelStep;
-        copy.areaInterval = Math.Max(1, labels.Count);
-        copy.itemGridStep = Math.Max(1, labels.Count / 10);
-        copy.itemLabelStep = copy.itemGridStep;
+        copy.pointsPerPage = Math.Max(1, labels.Count);
+        copy.pointGridStep = Math.Max(1, labels.Count / 10);
+        copy.pointLabelStep = copy.pointGridStep;
         copy.dashedAxisLine = dashedAxisLine;
         copy.backColor = backColor;
         copy.marginalColor = marginalColor;
-        copy.axisBackColor = axisBackColor;
-        copy.axisTextColor = axisTextColor;
-        copy.axisIntervalColor = axisIntervalColor;
-        copy.axisObserverColor = axisObserverColor;
-        copy.areaIntervalColor = areaIntervalColor;
-        copy.areaObserverColor = areaObserverColor;
+        copy.axisLineColor = axisLineColor;
+        copy.legendTextColor = legendTextColor;
+        copy.valueLabelColor = valueLabelColor;
+        copy.pointLabelColor = pointLabelColor;
+        copy.valueGridColor = valueGridColor;
+        copy.pointGridColor = pointGridColor;
         return copy;
     }
 
@@ -346,38 +346,38 @@ public class ChartData : UserControl
         {
             g.FillRectangle(back, plot);
         }
-        int first = (position - 1) * areaInterval;
-        float span = axisHeight - dataPointSize;
-        float X(int k) => plot.Left + k * (float)plot.Width / Math.Max(1, areaInterval - 1);
-        float Y(float v) => plot.Bottom - (v - dataPointSize) * plot.Height / span;
+        int first = (position - 1) * pointsPerPage;
+        float span = maxValue - minValue;
+        float X(int k) => plot.Left + k * (float)plot.Width / Math.Max(1, pointsPerPage - 1);
+        float Y(float v) => plot.Bottom - (v - minValue) * plot.Height / span;
 
-        using (Pen grid = new Pen(areaIntervalColor))
-        using (Brush text = new SolidBrush(axisIntervalColor))
+        using (Pen grid = new Pen(valueGridColor))
+        using (Brush text = new SolidBrush(valueLabelColor))
         {
             for (int j = 0; j * valueGridStep <= span + valueGridStep / 2; j++)
             {
-                g.DrawLine(grid, plot.Left, Y(dataPointSize + j * valueGridStep), plot.Right, Y(dataPointSize + j * valueGridStep));
+                g.DrawLine(grid, plot.Left, Y(minValue + j * valueGridStep), plot.Right, Y(minValue + j * valueGridStep));
             }
             for (int j = 0; j * valueLabelStep <= span + valueLabelStep / 2; j++)
             {
-                float v = dataPointSize + j * valueLabelStep;
+                float v = minValue + j * valueLabelStep;
                 g.DrawString(Math.Round(v, 4).ToString(), Font, text, 2, Y(v) - Font.Height / 2);
             }
         }
-        using (Pen grid = new Pen(areaObserverColor))
-        using (Brush text = new SolidBrush(axisObserverColor))
+        using (Pen grid = new Pen(pointGridColor))
+        using (Brush text = new SolidBrush(pointLabelColor))
         using (StringFormat centred = new StringFormat { Alignment = StringAlignment.Center })
         {
-            for (int k = 0; k < areaInterval; k += itemGridStep)
+            for (int k = 0; k < pointsPerPage; k += pointGridStep)
             {
                 g.DrawLine(grid, X(k), plot.Top, X(k), plot.Bottom);
             }
-            for (int k = 0; k < areaInterval; k += itemLabelStep)
+            for (int k = 0; k < pointsPerPage; k += pointLabelStep)
             {
                 g.DrawString((first + k).ToString(), Font, text, X(k), plot.Bottom + 4, centred);
             }
         }
-        using (Pen axis = new Pen(axisBackColor))
+        using (Pen axis = new Pen(axisLineColor))
         {
             axis.DashStyle = dashedAxisLine ? DashStyle.Dash : DashStyle.Solid;
             g.DrawRectangle(axis, plot);
@@ -391,7 +391,7 @@ public class ChartData : UserControl
             using (Brush mark = new SolidBrush(axisColor[s]))
             {
                 PointF? last = null;
-                for (int k = 0; k < areaInterval && first + k < values.Count; k++)
+                for (int k = 0; k < pointsPerPage && first + k < values.Count; k++)
                 {
                     float v = values[first + k][s];
                     if (float.IsNaN(v))
@@ -412,7 +412,7 @@ public class ChartData : UserControl
         g.ResetClip();
 
         float legendX = plot.Left;
-        using (Brush text = new SolidBrush(axisTextColor))
+        using (Brush text = new SolidBrush(legendTextColor))
         {
             for (int s = 0; s < AxisCount; s++)
             {

@@ -12,9 +12,9 @@ using System.Text;
 /// </summary>
 public sealed class MainForm : System.Windows.Forms.Form
 {
-    private float xp;
+    private float yp;
     private int point;
-    private float yp = 50;
+    private float xp = 50;
     private float zp = -50;
     /// <summary>
     /// These are the exclusive upper bounds of the whole part of each random step, and the -9
@@ -278,7 +278,7 @@ public sealed class MainForm : System.Windows.Forms.Form
     private void ShowGraphPE()
     {
         // The text reads "position,count", for example "12,40".
-        OpeModeLabel.Text = GraphPanel1.GetDisplayPosition().ToString() + "," + GraphPanel1.GetDataPointCount().ToString();
+        PositionLabel.Text = GraphPanel1.GetCurrentPage().ToString() + "," + GraphPanel1.GetPageCount().ToString();
     }
 
 
@@ -289,45 +289,45 @@ public sealed class MainForm : System.Windows.Forms.Form
         try
         {
             // Random step for X.
-            float XposNew = (float)(random.Next(xm, xw) + random.NextDouble() - random.NextDouble());
+            float xStep = (float)(random.Next(xm, xw) + random.NextDouble() - random.NextDouble());
             // Random step for Y.
-            float YposNew = (float)(random.Next(ym, yw) + random.NextDouble() - random.NextDouble());
+            float yStep = (float)(random.Next(ym, yw) + random.NextDouble() - random.NextDouble());
             // Random step for Z.
-            float ZposNew = (float)(random.Next(zm, zw) + random.NextDouble() - random.NextDouble());
-            // Each step is added to the value whose border sets its bound: XposNew goes to yp, and
-            // yp at a border resets xw, which shapes the next XposNew.
-            yp += XposNew;
-            xp += YposNew;
-            zp += ZposNew;
+            float zStep = (float)(random.Next(zm, zw) + random.NextDouble() - random.NextDouble());
+            // Each step is added to the value whose border sets its bound: xStep goes to xp, and
+            // xp at a border resets xw, which shapes the next xStep.
+            xp += xStep;
+            yp += yStep;
+            zp += zStep;
             // Values are rounded to 2 places before the border test, so a stored point never has
             // more than 2 decimals.
-            yp = (float)System.Math.Round((double)yp, 2);
-            xp = (float)System.Math.Round((double)xp, 2);
-            zp = (float)System.Math.Round((double)zp, 2);
+            xp = (float)System.Math.Round(xp, 2);
+            yp = (float)System.Math.Round(yp, 2);
+            zp = (float)System.Math.Round(zp, 2);
 
             //If it is the border, push it back.
-            if (yp <= -70)
+            if (xp <= -70)
             {
                 // The push-back is 9 to 35 (Next(9, 36)). The new bound turns the drift inward: 11
                 // gives +0.5 per tick after the low border, and 7 gives -1.5 after the high
                 // border.
-                yp = yp + random.Next(9, 36);
-                xw = 11;
-            }
-            else if (70 <= yp)
-            {
-                yp = yp - random.Next(9, 36);
-                xw = 7;
-            }
-
-            if (xp <= -70)
-            {
                 xp = xp + random.Next(9, 36);
-                yw = 11;
+                xw = 11;
             }
             else if (70 <= xp)
             {
                 xp = xp - random.Next(9, 36);
+                xw = 7;
+            }
+
+            if (yp <= -70)
+            {
+                yp = yp + random.Next(9, 36);
+                yw = 11;
+            }
+            else if (70 <= yp)
+            {
+                yp = yp - random.Next(9, 36);
                 yw = 7;
             }
 
@@ -343,8 +343,8 @@ public sealed class MainForm : System.Windows.Forms.Form
             }
 
             // Set the data.
-            GraphPanel1.SetDataPoint(this.point, 0, yp, false);
-            GraphPanel1.SetDataPoint(this.point, 1, xp, false);
+            GraphPanel1.SetDataPoint(this.point, 0, xp, false);
+            GraphPanel1.SetDataPoint(this.point, 1, yp, false);
             GraphPanel1.SetDataPoint(this.point, 2, zp, false);
             // The label is the time of the tick to the millisecond, so points made within the same
             // millisecond share a label.
@@ -354,12 +354,12 @@ public sealed class MainForm : System.Windows.Forms.Form
             if (AutoResettingCB.Checked)
             {
                 // Keep the newest data point in view.
-                GraphPanel1.AutoResettingAxes(false);
+                GraphPanel1.MoveToLast(false);
             }
 
             // Draw the graph.
             GraphPanel1.Draw();
-            // Show the position in OpeModeLabel.
+            // Show the position in PositionLabel.
             ShowGraphPE();
 
             // Increase the number of plots by one.
@@ -376,69 +376,69 @@ public sealed class MainForm : System.Windows.Forms.Form
         try
         {
             // Random step for X.
-            float XposNew = (float)(random.NextDouble() - random.NextDouble());
+            float xStep = (float)(random.NextDouble() - random.NextDouble());
             // Random step for Y.
-            float YposNew = (float)(random.NextDouble() - random.NextDouble());
+            float yStep = (float)(random.NextDouble() - random.NextDouble());
             // Random step for Z.
-            float ZposNew = (float)(random.NextDouble() - random.NextDouble());
+            float zStep = (float)(random.NextDouble() - random.NextDouble());
             // Each step is the difference of two NextDouble values, within (-1, 1), scaled by 0.1,
             // so one tick moves each value by less than 0.1.
-            yp += XposNew * 0.1f;
-            xp += YposNew * 0.1f;
-            zp += ZposNew * 0.1f;
+            xp += xStep * 0.1f;
+            yp += yStep * 0.1f;
+            zp += zStep * 0.1f;
 
             //If it is the border, make it look like a mirror.
-            if (yp <= -0.7f)
-            {
-                // The step that crossed the border is reflected from the border itself. Example:
-                // yp 0.68 with XposNew 0.3 reaches 0.71, which is at or past 0.7, so it becomes
-                // 0.7 - 0.03 = 0.67.
-                yp = -0.7f - XposNew * 0.1f;
-            }
-            else if (0.7f <= yp)
-            {
-                yp = 0.7f - XposNew * 0.1f;
-            }
-
             if (xp <= -0.7f)
             {
-                xp = -0.7f - YposNew * 0.1f;
+                // The step that crossed the border is reflected from the border itself. Example:
+                // xp 0.68 with xStep 0.3 reaches 0.71, which is at or past 0.7, so it becomes
+                // 0.7 - 0.03 = 0.67.
+                xp = -0.7f - xStep * 0.1f;
             }
             else if (0.7f <= xp)
             {
-                xp = 0.7f - YposNew * 0.1f;
+                xp = 0.7f - xStep * 0.1f;
+            }
+
+            if (yp <= -0.7f)
+            {
+                yp = -0.7f - yStep * 0.1f;
+            }
+            else if (0.7f <= yp)
+            {
+                yp = 0.7f - yStep * 0.1f;
             }
 
             if (zp <= -0.7f)
             {
-                zp = -0.7f - ZposNew * 0.1f;
+                zp = -0.7f - zStep * 0.1f;
             }
             else if (0.7f <= zp)
             {
-                zp = 0.7f - ZposNew * 0.1f;
+                zp = 0.7f - zStep * 0.1f;
             }
 
             // Rounding to 4 places comes after the reflection, so the stored value is the
             // reflected one.
-            yp = (float)System.Math.Round((double)yp, 4);
-            xp = (float)System.Math.Round((double)xp, 4);
-            zp = (float)System.Math.Round((double)zp, 4);
+            xp = (float)System.Math.Round(xp, 4);
+            yp = (float)System.Math.Round(yp, 4);
+            zp = (float)System.Math.Round(zp, 4);
 
             // Set the data.
-            GraphPanel1.SetDataPoint(this.point, 0, yp, false);
-            GraphPanel1.SetDataPoint(this.point, 1, xp, false);
+            GraphPanel1.SetDataPoint(this.point, 0, xp, false);
+            GraphPanel1.SetDataPoint(this.point, 1, yp, false);
             GraphPanel1.SetDataPoint(this.point, 2, zp, false);
             GraphPanel1.SetDataPoint(this.point, System.DateTime.Now.ToString("HH:mm:ss.fff"), false);
 
             if (AutoResettingCB.Checked)
             {
                 // Keep the newest data point in view.
-                GraphPanel1.AutoResettingAxes(false);
+                GraphPanel1.MoveToLast(false);
             }
 
             // Draw the graph.
             GraphPanel1.Draw();
-            // Show the position in OpeModeLabel.
+            // Show the position in PositionLabel.
             ShowGraphPE();
                                     
             // Increase the number of plots by one.
@@ -457,8 +457,8 @@ public sealed class MainForm : System.Windows.Forms.Form
     private System.ComponentModel.IContainer components;
     private System.Windows.Forms.MenuStrip MyMenu;
     private System.Windows.Forms.ToolStripMenuItem MyMenuFile;
+    private System.Windows.Forms.ToolStripMenuItem OpenGraphData;
     private System.Windows.Forms.ToolStripMenuItem SaveGraphData;
-    private System.Windows.Forms.ToolStripMenuItem SaveGraphDataAs;
     private System.Windows.Forms.ToolStripSeparator MyMenuSeparator1;
     private System.Windows.Forms.ToolStripMenuItem Exit;
     private System.Windows.Forms.ToolStripMenuItem MyMenuHelp;
@@ -486,15 +486,15 @@ public sealed class MainForm : System.Windows.Forms.Form
     private System.Windows.Forms.NumericUpDown PointNow;
     private System.Windows.Forms.Label ModeAxisZLabel;
     private System.Windows.Forms.Label ModeAxisXYLabel;
-    private System.Windows.Forms.TextBox ModeAxisZTextBox;
-    private System.Windows.Forms.Label ModeAxisYLabel;
-    private System.Windows.Forms.TextBox ModeAxisYTextBox;
-    private System.Windows.Forms.Label ModeAxisXLabel;
-    private System.Windows.Forms.Label AxisXLabel;
+    private System.Windows.Forms.TextBox PointLabelTextBox;
+    private System.Windows.Forms.Label AxisXColorLabel;
+    private System.Windows.Forms.TextBox AxisZTextBox;
+    private System.Windows.Forms.Label AxisYColorLabel;
+    private System.Windows.Forms.Label AxisZColorLabel;
     private System.Windows.Forms.Button ModeAxisApplyButton;
-    private System.Windows.Forms.TextBox ModeAxisXTextBox;
+    private System.Windows.Forms.TextBox AxisYTextBox;
     private System.Windows.Forms.CheckBox RangeXCB;
-    private System.Windows.Forms.TextBox ZImaxTextBox;
+    private System.Windows.Forms.TextBox AxisXTextBox;
     private System.Windows.Forms.CheckBox RangeYCB;
     private System.Windows.Forms.CheckBox RangeZCB;
     private System.Windows.Forms.GroupBox AutoResettingGB;
@@ -509,13 +509,13 @@ public sealed class MainForm : System.Windows.Forms.Form
     private System.Windows.Forms.Timer AutoResettingTimer;
     private System.Windows.Forms.Panel panel1;
     private ChartData GraphPanel1;
-    private System.Windows.Forms.Button ModeResetLabel;
+    private System.Windows.Forms.Button DataWindowBtn;
     private System.Windows.Forms.Panel PointPanel;
     private System.Windows.Forms.Panel panel2;
-    private System.Windows.Forms.Label OpeModeLabel;
-    private System.Windows.Forms.Button MinusBtn;
-    private System.Windows.Forms.Button PrevBtn;
-    private System.Windows.Forms.Button PlayBtn;
+    private System.Windows.Forms.Label PositionLabel;
+    private System.Windows.Forms.Button BackwardBtn;
+    private System.Windows.Forms.Button LastBtn;
+    private System.Windows.Forms.Button FirstBtn;
     private System.Windows.Forms.Button NextBtn;
     private System.Windows.Forms.CheckBox AutoResettingCB;
     private System.Windows.Forms.Button ModeResetBtn;
@@ -572,16 +572,16 @@ public sealed class MainForm : System.Windows.Forms.Form
         // and the chart or table choice.
         if (AppInfo.ApplicationType == "StudentBio")
         {
+            OpenGraphData.Enabled = true;
             SaveGraphData.Enabled = true;
-            SaveGraphDataAs.Enabled = true;
-            ModeResetLabel.Enabled = true;
+            DataWindowBtn.Enabled = true;
             TwoOrEightGroupBox.Enabled = true;
         }
         else
         {
+            OpenGraphData.Enabled = false;
             SaveGraphData.Enabled = false;
-            SaveGraphDataAs.Enabled = false;
-            ModeResetLabel.Enabled = false;
+            DataWindowBtn.Enabled = false;
             TwoOrEightGroupBox.Enabled = false;
         }
 
@@ -755,19 +755,19 @@ public sealed class MainForm : System.Windows.Forms.Form
     private void RangeZCheckedChanged(object sender, System.EventArgs e)
     {
         // If 'RangeZCB' is checked, the Z value can be entered.
-        ModeAxisYTextBox.Enabled = RangeZCB.Checked;
+        AxisZTextBox.Enabled = RangeZCB.Checked;
     }
 
     private void RangeYCheckedChanged(object sender, System.EventArgs e)
     {
         // If 'RangeYCB' is checked, the Y value can be entered.
-        ModeAxisXTextBox.Enabled = RangeYCB.Checked;
+        AxisYTextBox.Enabled = RangeYCB.Checked;
     }
 
     private void RangeXCheckedChanged(object sender, System.EventArgs e)
     {
         // If 'RangeXCB' is checked, the X value can be entered.
-        ZImaxTextBox.Enabled = RangeXCB.Checked;
+        AxisXTextBox.Enabled = RangeXCB.Checked;
     }
     // Line of the data input component group.
 
@@ -788,7 +788,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         }
     }
 
-    private void ResetModeResetBtnClick(object sender, System.EventArgs e)
+    private void ModeResetBtnClick(object sender, System.EventArgs e)
     {
         // Initialize the graph.
         point = 0;
@@ -797,13 +797,13 @@ public sealed class MainForm : System.Windows.Forms.Form
         ShowGraphPE();
         // These are the same start values as the field initialisers, so the walk starts again from
         // where a new form would start.
-        yp = 50;
-        xp = 0;
+        xp = 50;
+        yp = 0;
         zp = -50;
     }
 
     // Line of the navigation buttons.
-    private void PlayBtnClick(object sender, System.EventArgs e)
+    private void FirstBtnClick(object sender, System.EventArgs e)
     {
         // Moving by hand unchecks the follow box, so the next point does not pull the view back.
         AutoResettingCB.Checked = false;
@@ -811,7 +811,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         ShowGraphPE();
     }
 
-    private void MinusBtnClick(object sender, System.EventArgs e)
+    private void BackwardBtnClick(object sender, System.EventArgs e)
     {
         AutoResettingCB.Checked = false;
         GraphPanel1.MoveBackward(true);
@@ -825,17 +825,17 @@ public sealed class MainForm : System.Windows.Forms.Form
         ShowGraphPE();
     }
 
-    private void PrevBtnClick(object sender, System.EventArgs e)
+    private void LastBtnClick(object sender, System.EventArgs e)
     {
         // The axes are reset without changing the follow box.
-        GraphPanel1.AutoResettingAxes(true);
+        GraphPanel1.MoveToLast(true);
         ShowGraphPE();
     }
     // Line of the navigation buttons.
 
 
     //Line of the automatic plot component group.
-    private void AutoResettingCBCheckedChanged(object sender, System.EventArgs e)
+    private void AutoResettingStartCheckedChanged(object sender, System.EventArgs e)
     {
         // Leaving the automatic plot stops the timer.
         if (!AutoResettingStartRB.Checked)
@@ -851,7 +851,7 @@ public sealed class MainForm : System.Windows.Forms.Form
     }
 
     // Line for oper mode.
-    private void RangeTimeIdlValueChanged(object sender, System.EventArgs e)
+    private void TimerStartCheckedChanged(object sender, System.EventArgs e)
     {
         // The interval can be changed only while the timer is stopped.
         TimeIdlNUD.Enabled = !TimerStartRB.Checked;
@@ -872,7 +872,7 @@ public sealed class MainForm : System.Windows.Forms.Form
     // Line for oper mode.
 
     // Line for application of a graph mode.
-    private void ColorSchemeColorCheckedChanged(object sender, System.EventArgs e)
+    private void Type3DCheckedChanged(object sender, System.EventArgs e)
     {
         // Keep one of the pair checked.
         if (!Type3DRb.Checked)
@@ -913,12 +913,12 @@ public sealed class MainForm : System.Windows.Forms.Form
             //Graph colors: white, white, black, black, gray, gray, light gray, light gray.
             GraphPanel1.SetBackColor(Color.White);
             GraphPanel1.SetMarginalColor(Color.White);
-            GraphPanel1.SetAxisBackColor(Color.Black);
-            GraphPanel1.SetAxisTextColor(Color.Black);
-            GraphPanel1.SetAxisIntervalColor(Color.Gray);
-            GraphPanel1.SetAxisObserverColor(Color.Gray);
-            GraphPanel1.SetAreaIntervalColor(Color.LightGray);
-            GraphPanel1.SetAreaObserverColor(Color.LightGray);
+            GraphPanel1.SetAxisLineColor(Color.Black);
+            GraphPanel1.SetLegendTextColor(Color.Black);
+            GraphPanel1.SetValueLabelColor(Color.Gray);
+            GraphPanel1.SetPointLabelColor(Color.Gray);
+            GraphPanel1.SetValueGridColor(Color.LightGray);
+            GraphPanel1.SetPointGridColor(Color.LightGray);
         }
         else
         {
@@ -929,21 +929,21 @@ public sealed class MainForm : System.Windows.Forms.Form
             //Graph colors: black, blue, white, white, white, white, silver, silver.
             GraphPanel1.SetBackColor(Color.Black);
             GraphPanel1.SetMarginalColor(Color.Blue);
-            GraphPanel1.SetAxisBackColor(Color.White);
-            GraphPanel1.SetAxisTextColor(Color.White);
-            GraphPanel1.SetAxisIntervalColor(Color.White);
-            GraphPanel1.SetAxisObserverColor(Color.White);
-            GraphPanel1.SetAreaIntervalColor(Color.Silver);
-            GraphPanel1.SetAreaObserverColor(Color.Silver);
+            GraphPanel1.SetAxisLineColor(Color.White);
+            GraphPanel1.SetLegendTextColor(Color.White);
+            GraphPanel1.SetValueLabelColor(Color.White);
+            GraphPanel1.SetPointLabelColor(Color.White);
+            GraphPanel1.SetValueGridColor(Color.Silver);
+            GraphPanel1.SetPointGridColor(Color.Silver);
         }
 
         // The small colour bars beside the data input boxes follow the axis colours.
-        ModeAxisYLabel.BackColor = GraphPanel1.AxisColor()[0];
-        ModeAxisXLabel.BackColor = GraphPanel1.AxisColor()[1];
-        AxisXLabel.BackColor = GraphPanel1.AxisColor()[2];
+        AxisXColorLabel.BackColor = GraphPanel1.AxisColor()[0];
+        AxisYColorLabel.BackColor = GraphPanel1.AxisColor()[1];
+        AxisZColorLabel.BackColor = GraphPanel1.AxisColor()[2];
     }
     // Line for application of a graph mode.
-    private void GraphTypeChanged(object sender, System.EventArgs e)
+    private void NarrowCheckedChanged(object sender, System.EventArgs e)
     {
         // Keep one of the pair checked.
         if (!NarrowRb.Checked)
@@ -954,21 +954,21 @@ public sealed class MainForm : System.Windows.Forms.Form
         // If <NarrowRb> is checked, use the large sizes, otherwise the small ones.
         if (NarrowRb.Checked)
         {
-            GraphPanel1.SetAxisHeight(100);
-            GraphPanel1.SetDataPointSize(-100);
-            GraphPanel1.AutoResettingAxesHeightOffset(20);
-            GraphPanel1.AutoResettingDataPointsHeightOffset(20);
+            GraphPanel1.SetMaxValue(100);
+            GraphPanel1.SetMinValue(-100);
+            GraphPanel1.SetValueGridStep(20);
+            GraphPanel1.SetValueLabelStep(20);
         }
         else
         {
-            GraphPanel1.SetAxisHeight(1);
-            GraphPanel1.SetDataPointSize(-1);
-            GraphPanel1.AutoResettingAxesHeightOffset(0.2f);
-            GraphPanel1.AutoResettingDataPointsHeightOffset(0.2f);
+            GraphPanel1.SetMaxValue(1);
+            GraphPanel1.SetMinValue(-1);
+            GraphPanel1.SetValueGridStep(0.2f);
+            GraphPanel1.SetValueLabelStep(0.2f);
         }
     }
 
-    private void Margin(object sender, System.EventArgs e)
+    private void SmallCheckedChanged(object sender, System.EventArgs e)
     {
         // Keep one of the pair checked.
         if (!SmallRB.Checked)
@@ -979,38 +979,38 @@ public sealed class MainForm : System.Windows.Forms.Form
         //If <SmallRB> is checked, use the large intervals, otherwise the small ones.
         if (SmallRB.Checked)
         {
-            GraphPanel1.SetAreaInterval(100);
-            GraphPanel1.SetAxisInterval(10);
-            GraphPanel1.SetCrossingScreenJumpDistance(10);
+            GraphPanel1.SetPointsPerPage(100);
+            GraphPanel1.SetPointGridStep(10);
+            GraphPanel1.SetPointLabelStep(10);
         }
         else
         {
-            GraphPanel1.SetAreaInterval(10);
-            GraphPanel1.SetAxisInterval(1);
-            GraphPanel1.SetCrossingScreenJumpDistance(1);
+            GraphPanel1.SetPointsPerPage(10);
+            GraphPanel1.SetPointGridStep(1);
+            GraphPanel1.SetPointLabelStep(1);
         }
 
         // A smaller area interval can leave the display position past the last point, so it is
         // brought back to the point count.
-        if (GraphPanel1.GetDataPointCount() < GraphPanel1.GetDisplayPosition())
+        if (GraphPanel1.GetPageCount() < GraphPanel1.GetCurrentPage())
         {
-            GraphPanel1.SetDisplayPosition(GraphPanel1.GetDataPointCount(), true);
+            GraphPanel1.SetCurrentPage(GraphPanel1.GetPageCount(), true);
         }
 
         ShowGraphPE();
     }
 
     // Add the entered values at the chosen position.
-    private void LogPaletteClick(object sender, System.EventArgs e)
+    private void ModeAxisApplyButtonClick(object sender, System.EventArgs e)
     {
         // Set values of X mode.
-        if (ZImaxTextBox.Enabled)
+        if (AxisXTextBox.Enabled)
         {
             try
             {
                 // Text that cannot be parsed clears this axis of the point instead of keeping an
                 // old value.
-                GraphPanel1.SetDataPoint((int)PointNow.Value, 0, float.Parse(ZImaxTextBox.Text), false);
+                GraphPanel1.SetDataPoint((int)PointNow.Value, 0, float.Parse(AxisXTextBox.Text), false);
             }
             catch
             {
@@ -1024,11 +1024,11 @@ public sealed class MainForm : System.Windows.Forms.Form
         }
 
         // Set values of Y mode.
-        if (ModeAxisXTextBox.Enabled)
+        if (AxisYTextBox.Enabled)
         {
             try
             {
-                GraphPanel1.SetDataPoint((int)PointNow.Value, 1, float.Parse(ModeAxisXTextBox.Text), false);
+                GraphPanel1.SetDataPoint((int)PointNow.Value, 1, float.Parse(AxisYTextBox.Text), false);
             }
             catch
             {
@@ -1042,11 +1042,11 @@ public sealed class MainForm : System.Windows.Forms.Form
 
 
         // Set values of Z mode.
-        if (ModeAxisYTextBox.Enabled)
+        if (AxisZTextBox.Enabled)
         {
             try
             {
-                GraphPanel1.SetDataPoint((int)PointNow.Value, 2, float.Parse(ModeAxisYTextBox.Text), false);
+                GraphPanel1.SetDataPoint((int)PointNow.Value, 2, float.Parse(AxisZTextBox.Text), false);
             }
             catch
             {
@@ -1060,12 +1060,12 @@ public sealed class MainForm : System.Windows.Forms.Form
 
         // The label of the point comes from the name text box, whatever the check boxes are set
         // to.
-        GraphPanel1.SetDataPoint((int)PointNow.Value, ModeAxisZTextBox.Text, false);
+        GraphPanel1.SetDataPoint((int)PointNow.Value, PointLabelTextBox.Text, false);
 
         if (AutoResettingCB.Checked)
         {
             // Keep the newest data point in view.
-            GraphPanel1.AutoResettingAxes(false);
+            GraphPanel1.MoveToLast(false);
         }
 
         // Draw the graph.
@@ -1074,7 +1074,7 @@ public sealed class MainForm : System.Windows.Forms.Form
     }
     
     //Call the Timer.
-    private void ResettingFunction(object sender, System.EventArgs e)
+    private void AutoResettingTimerTick(object sender, System.EventArgs e)
     {
         // The walk follows the size setting: NarrowRb sets an axis height of 100, which matches
         // the ±70 borders of DynamicMove_AP, and the other choice sets a height of 1, which
@@ -1111,8 +1111,8 @@ public sealed class MainForm : System.Windows.Forms.Form
         System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(MainForm));
         this.MyMenu = new System.Windows.Forms.MenuStrip();
         this.MyMenuFile = new System.Windows.Forms.ToolStripMenuItem();
+        this.OpenGraphData = new System.Windows.Forms.ToolStripMenuItem();
         this.SaveGraphData = new System.Windows.Forms.ToolStripMenuItem();
-        this.SaveGraphDataAs = new System.Windows.Forms.ToolStripMenuItem();
         this.MyMenuSeparator1 = new System.Windows.Forms.ToolStripSeparator();
         this.Exit = new System.Windows.Forms.ToolStripMenuItem();
         this.MyMenuHelp = new System.Windows.Forms.ToolStripMenuItem();
@@ -1140,15 +1140,15 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.PointNow = new System.Windows.Forms.NumericUpDown();
         this.ModeAxisZLabel = new System.Windows.Forms.Label();
         this.ModeAxisXYLabel = new System.Windows.Forms.Label();
-        this.ModeAxisZTextBox = new System.Windows.Forms.TextBox();
-        this.ModeAxisYLabel = new System.Windows.Forms.Label();
-        this.ModeAxisYTextBox = new System.Windows.Forms.TextBox();
-        this.ModeAxisXLabel = new System.Windows.Forms.Label();
-        this.AxisXLabel = new System.Windows.Forms.Label();
+        this.PointLabelTextBox = new System.Windows.Forms.TextBox();
+        this.AxisXColorLabel = new System.Windows.Forms.Label();
+        this.AxisZTextBox = new System.Windows.Forms.TextBox();
+        this.AxisYColorLabel = new System.Windows.Forms.Label();
+        this.AxisZColorLabel = new System.Windows.Forms.Label();
         this.ModeAxisApplyButton = new System.Windows.Forms.Button();
-        this.ModeAxisXTextBox = new System.Windows.Forms.TextBox();
+        this.AxisYTextBox = new System.Windows.Forms.TextBox();
         this.RangeXCB = new System.Windows.Forms.CheckBox();
-        this.ZImaxTextBox = new System.Windows.Forms.TextBox();
+        this.AxisXTextBox = new System.Windows.Forms.TextBox();
         this.RangeYCB = new System.Windows.Forms.CheckBox();
         this.RangeZCB = new System.Windows.Forms.CheckBox();
         this.AutoResettingGB = new System.Windows.Forms.GroupBox();
@@ -1163,13 +1163,13 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.AutoResettingTimer = new System.Windows.Forms.Timer(this.components);
         this.panel1 = new System.Windows.Forms.Panel();
         this.GraphPanel1 = new ChartData();
-        this.ModeResetLabel = new System.Windows.Forms.Button();
+        this.DataWindowBtn = new System.Windows.Forms.Button();
         this.PointPanel = new System.Windows.Forms.Panel();
         this.panel2 = new System.Windows.Forms.Panel();
-        this.OpeModeLabel = new System.Windows.Forms.Label();
-        this.MinusBtn = new System.Windows.Forms.Button();
-        this.PrevBtn = new System.Windows.Forms.Button();
-        this.PlayBtn = new System.Windows.Forms.Button();
+        this.PositionLabel = new System.Windows.Forms.Label();
+        this.BackwardBtn = new System.Windows.Forms.Button();
+        this.LastBtn = new System.Windows.Forms.Button();
+        this.FirstBtn = new System.Windows.Forms.Button();
         this.NextBtn = new System.Windows.Forms.Button();
         this.AutoResettingCB = new System.Windows.Forms.CheckBox();
         this.ModeResetBtn = new System.Windows.Forms.Button();
@@ -1205,27 +1205,27 @@ public sealed class MainForm : System.Windows.Forms.Form
         // MyMenuFile
         // 
         this.MyMenuFile.DropDownItems.AddRange(new System.Windows.Forms.ToolStripItem[] {
+            this.OpenGraphData,
             this.SaveGraphData,
-            this.SaveGraphDataAs,
             this.MyMenuSeparator1,
             this.Exit});
         this.MyMenuFile.Name = "MyMenuFile";
         this.MyMenuFile.Size = new System.Drawing.Size(85, 22);
         this.MyMenuFile.Text = "ファイル(&F)";
         // 
+        // OpenGraphData
+        // 
+        this.OpenGraphData.Name = "OpenGraphData";
+        this.OpenGraphData.Size = new System.Drawing.Size(119, 22);
+        this.OpenGraphData.Text = "開く...";
+        this.OpenGraphData.Click += new System.EventHandler(this.OpenAlgorithmData);
+        // 
         // SaveGraphData
         // 
         this.SaveGraphData.Name = "SaveGraphData";
         this.SaveGraphData.Size = new System.Drawing.Size(119, 22);
-        this.SaveGraphData.Text = "開く...";
-        this.SaveGraphData.Click += new System.EventHandler(this.OpenAlgorithmData);
-        // 
-        // SaveGraphDataAs
-        // 
-        this.SaveGraphDataAs.Name = "SaveGraphDataAs";
-        this.SaveGraphDataAs.Size = new System.Drawing.Size(119, 22);
-        this.SaveGraphDataAs.Text = "保存...";
-        this.SaveGraphDataAs.Click += new System.EventHandler(this.SaveAlgorithmData);
+        this.SaveGraphData.Text = "保存...";
+        this.SaveGraphData.Click += new System.EventHandler(this.SaveAlgorithmData);
         // 
         // MyMenuSeparator1
         // 
@@ -1346,7 +1346,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.Type3DRb.TabIndex = 0;
         this.Type3DRb.TabStop = true;
         this.Type3DRb.Text = "偶然（魚 On-Off)";
-        this.Type3DRb.CheckedChanged += new System.EventHandler(this.ColorSchemeColorCheckedChanged);
+        this.Type3DRb.CheckedChanged += new System.EventHandler(this.Type3DCheckedChanged);
         // 
         // ColorSchemeGroupBox
         // 
@@ -1412,7 +1412,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.SmallRB.TabIndex = 0;
         this.SmallRB.TabStop = true;
         this.SmallRB.Text = "小";
-        this.SmallRB.CheckedChanged += new System.EventHandler(this.Margin);
+        this.SmallRB.CheckedChanged += new System.EventHandler(this.SmallCheckedChanged);
         // 
         // MarginGroupBox
         // 
@@ -1445,7 +1445,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.NarrowRb.TabIndex = 0;
         this.NarrowRb.TabStop = true;
         this.NarrowRb.Text = "小";
-        this.NarrowRb.CheckedChanged += new System.EventHandler(this.GraphTypeChanged);
+        this.NarrowRb.CheckedChanged += new System.EventHandler(this.NarrowCheckedChanged);
         // 
         // MyDaGraph_Viewer
         // 
@@ -1463,15 +1463,15 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.RangeGroupBx.Controls.Add(this.PointNow);
         this.RangeGroupBx.Controls.Add(this.ModeAxisZLabel);
         this.RangeGroupBx.Controls.Add(this.ModeAxisXYLabel);
-        this.RangeGroupBx.Controls.Add(this.ModeAxisZTextBox);
-        this.RangeGroupBx.Controls.Add(this.ModeAxisYLabel);
-        this.RangeGroupBx.Controls.Add(this.ModeAxisYTextBox);
-        this.RangeGroupBx.Controls.Add(this.ModeAxisXLabel);
-        this.RangeGroupBx.Controls.Add(this.AxisXLabel);
+        this.RangeGroupBx.Controls.Add(this.PointLabelTextBox);
+        this.RangeGroupBx.Controls.Add(this.AxisXColorLabel);
+        this.RangeGroupBx.Controls.Add(this.AxisZTextBox);
+        this.RangeGroupBx.Controls.Add(this.AxisYColorLabel);
+        this.RangeGroupBx.Controls.Add(this.AxisZColorLabel);
         this.RangeGroupBx.Controls.Add(this.ModeAxisApplyButton);
-        this.RangeGroupBx.Controls.Add(this.ModeAxisXTextBox);
+        this.RangeGroupBx.Controls.Add(this.AxisYTextBox);
         this.RangeGroupBx.Controls.Add(this.RangeXCB);
-        this.RangeGroupBx.Controls.Add(this.ZImaxTextBox);
+        this.RangeGroupBx.Controls.Add(this.AxisXTextBox);
         this.RangeGroupBx.Controls.Add(this.RangeYCB);
         this.RangeGroupBx.Controls.Add(this.RangeZCB);
         this.RangeGroupBx.Enabled = false;
@@ -1514,50 +1514,50 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.ModeAxisXYLabel.Text = "何という";
         this.ModeAxisXYLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight;
         // 
-        // ModeAxisZTextBox
+        // PointLabelTextBox
         // 
-        this.ModeAxisZTextBox.Location = new System.Drawing.Point(200, 32);
-        this.ModeAxisZTextBox.Name = "ModeAxisZTextBox";
-        this.ModeAxisZTextBox.Size = new System.Drawing.Size(125, 19);
-        this.ModeAxisZTextBox.TabIndex = 10;
-        this.ModeAxisZTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
+        this.PointLabelTextBox.Location = new System.Drawing.Point(200, 32);
+        this.PointLabelTextBox.Name = "PointLabelTextBox";
+        this.PointLabelTextBox.Size = new System.Drawing.Size(125, 19);
+        this.PointLabelTextBox.TabIndex = 10;
+        this.PointLabelTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center;
         // 
-        // ModeAxisYLabel
+        // AxisXColorLabel
         // 
-        this.ModeAxisYLabel.BackColor = System.Drawing.Color.Red;
-        this.ModeAxisYLabel.Location = new System.Drawing.Point(20, 32);
-        this.ModeAxisYLabel.Name = "ModeAxisYLabel";
-        this.ModeAxisYLabel.Size = new System.Drawing.Size(20, 5);
-        this.ModeAxisYLabel.TabIndex = 0;
-        this.ModeAxisYLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
+        this.AxisXColorLabel.BackColor = System.Drawing.Color.Red;
+        this.AxisXColorLabel.Location = new System.Drawing.Point(20, 32);
+        this.AxisXColorLabel.Name = "AxisXColorLabel";
+        this.AxisXColorLabel.Size = new System.Drawing.Size(20, 5);
+        this.AxisXColorLabel.TabIndex = 0;
+        this.AxisXColorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
         // 
-        // ModeAxisYTextBox
+        // AxisZTextBox
         // 
-        this.ModeAxisYTextBox.Location = new System.Drawing.Point(70, 75);
-        this.ModeAxisYTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
-        this.ModeAxisYTextBox.Name = "ModeAxisYTextBox";
-        this.ModeAxisYTextBox.Size = new System.Drawing.Size(45, 19);
-        this.ModeAxisYTextBox.TabIndex = 8;
-        this.ModeAxisYTextBox.Text = "37.2";
-        this.ModeAxisYTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
+        this.AxisZTextBox.Location = new System.Drawing.Point(70, 75);
+        this.AxisZTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
+        this.AxisZTextBox.Name = "AxisZTextBox";
+        this.AxisZTextBox.Size = new System.Drawing.Size(45, 19);
+        this.AxisZTextBox.TabIndex = 8;
+        this.AxisZTextBox.Text = "37.2";
+        this.AxisZTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
         // 
-        // ModeAxisXLabel
+        // AxisYColorLabel
         // 
-        this.ModeAxisXLabel.BackColor = System.Drawing.Color.Blue;
-        this.ModeAxisXLabel.Location = new System.Drawing.Point(20, 57);
-        this.ModeAxisXLabel.Name = "ModeAxisXLabel";
-        this.ModeAxisXLabel.Size = new System.Drawing.Size(20, 5);
-        this.ModeAxisXLabel.TabIndex = 3;
-        this.ModeAxisXLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
+        this.AxisYColorLabel.BackColor = System.Drawing.Color.Blue;
+        this.AxisYColorLabel.Location = new System.Drawing.Point(20, 57);
+        this.AxisYColorLabel.Name = "AxisYColorLabel";
+        this.AxisYColorLabel.Size = new System.Drawing.Size(20, 5);
+        this.AxisYColorLabel.TabIndex = 3;
+        this.AxisYColorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
         // 
-        // AxisXLabel
+        // AxisZColorLabel
         // 
-        this.AxisXLabel.BackColor = System.Drawing.Color.Green;
-        this.AxisXLabel.Location = new System.Drawing.Point(20, 82);
-        this.AxisXLabel.Name = "AxisXLabel";
-        this.AxisXLabel.Size = new System.Drawing.Size(20, 5);
-        this.AxisXLabel.TabIndex = 6;
-        this.AxisXLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
+        this.AxisZColorLabel.BackColor = System.Drawing.Color.Green;
+        this.AxisZColorLabel.Location = new System.Drawing.Point(20, 82);
+        this.AxisZColorLabel.Name = "AxisZColorLabel";
+        this.AxisZColorLabel.Size = new System.Drawing.Size(20, 5);
+        this.AxisZColorLabel.TabIndex = 6;
+        this.AxisZColorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
         // 
         // ModeAxisApplyButton
         // 
@@ -1567,17 +1567,17 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.ModeAxisApplyButton.Size = new System.Drawing.Size(60, 24);
         this.ModeAxisApplyButton.TabIndex = 13;
         this.ModeAxisApplyButton.Text = "OK";
-        this.ModeAxisApplyButton.Click += new System.EventHandler(this.LogPaletteClick);
+        this.ModeAxisApplyButton.Click += new System.EventHandler(this.ModeAxisApplyButtonClick);
         // 
-        // ModeAxisXTextBox
+        // AxisYTextBox
         // 
-        this.ModeAxisXTextBox.Location = new System.Drawing.Point(70, 50);
-        this.ModeAxisXTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
-        this.ModeAxisXTextBox.Name = "ModeAxisXTextBox";
-        this.ModeAxisXTextBox.Size = new System.Drawing.Size(45, 19);
-        this.ModeAxisXTextBox.TabIndex = 5;
-        this.ModeAxisXTextBox.Text = "high";
-        this.ModeAxisXTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
+        this.AxisYTextBox.Location = new System.Drawing.Point(70, 50);
+        this.AxisYTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
+        this.AxisYTextBox.Name = "AxisYTextBox";
+        this.AxisYTextBox.Size = new System.Drawing.Size(45, 19);
+        this.AxisYTextBox.TabIndex = 5;
+        this.AxisYTextBox.Text = "high";
+        this.AxisYTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
         // 
         // RangeXCB
         // 
@@ -1590,15 +1590,15 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.RangeXCB.TabIndex = 1;
         this.RangeXCB.CheckedChanged += new System.EventHandler(this.RangeXCheckedChanged);
         // 
-        // ZImaxTextBox
+        // AxisXTextBox
         // 
-        this.ZImaxTextBox.Location = new System.Drawing.Point(70, 25);
-        this.ZImaxTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
-        this.ZImaxTextBox.Name = "ZImaxTextBox";
-        this.ZImaxTextBox.Size = new System.Drawing.Size(45, 19);
-        this.ZImaxTextBox.TabIndex = 2;
-        this.ZImaxTextBox.Text = "0";
-        this.ZImaxTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
+        this.AxisXTextBox.Location = new System.Drawing.Point(70, 25);
+        this.AxisXTextBox.ImeMode = System.Windows.Forms.ImeMode.Disable;
+        this.AxisXTextBox.Name = "AxisXTextBox";
+        this.AxisXTextBox.Size = new System.Drawing.Size(45, 19);
+        this.AxisXTextBox.TabIndex = 2;
+        this.AxisXTextBox.Text = "0";
+        this.AxisXTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right;
         // 
         // RangeYCB
         // 
@@ -1663,7 +1663,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.AutoResettingStartRB.TabIndex = 0;
         this.AutoResettingStartRB.TabStop = true;
         this.AutoResettingStartRB.Text = "二空間 (赤/青)";
-        this.AutoResettingStartRB.CheckedChanged += new System.EventHandler(this.AutoResettingCBCheckedChanged);
+        this.AutoResettingStartRB.CheckedChanged += new System.EventHandler(this.AutoResettingStartCheckedChanged);
         // 
         // GraphViewerOptionsGB
         // 
@@ -1702,7 +1702,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.TimerStartRB.TabIndex = 2;
         this.TimerStartRB.Text = "開始";
         this.TimerStartRB.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
-        this.TimerStartRB.CheckedChanged += new System.EventHandler(this.RangeTimeIdlValueChanged);
+        this.TimerStartRB.CheckedChanged += new System.EventHandler(this.TimerStartCheckedChanged);
         // 
         // TimeIdlNUD
         // 
@@ -1738,13 +1738,13 @@ public sealed class MainForm : System.Windows.Forms.Form
         // 
         // AutoResettingTimer
         // 
-        this.AutoResettingTimer.Tick += new System.EventHandler(this.ResettingFunction);
+        this.AutoResettingTimer.Tick += new System.EventHandler(this.AutoResettingTimerTick);
         // 
         // panel1
         // 
         this.panel1.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D;
         this.panel1.Controls.Add(this.GraphPanel1);
-        this.panel1.Controls.Add(this.ModeResetLabel);
+        this.panel1.Controls.Add(this.DataWindowBtn);
         this.panel1.Controls.Add(this.PointPanel);
         this.panel1.Controls.Add(this.AutoResettingCB);
         this.panel1.Controls.Add(this.ModeResetBtn);
@@ -1761,22 +1761,22 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.GraphPanel1.Size = new System.Drawing.Size(710, 300);
         this.GraphPanel1.TabIndex = 0;
         // 
-        // ModeResetLabel
+        // DataWindowBtn
         // 
-        this.ModeResetLabel.FlatStyle = System.Windows.Forms.FlatStyle.System;
-        this.ModeResetLabel.Location = new System.Drawing.Point(15, 330);
-        this.ModeResetLabel.Name = "ModeResetLabel";
-        this.ModeResetLabel.Size = new System.Drawing.Size(80, 24);
-        this.ModeResetLabel.TabIndex = 1;
-        this.ModeResetLabel.Text = "新デ=NuDAta";
-        this.ModeResetLabel.Click += new System.EventHandler(this.ShowDataWindow);
+        this.DataWindowBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
+        this.DataWindowBtn.Location = new System.Drawing.Point(15, 330);
+        this.DataWindowBtn.Name = "DataWindowBtn";
+        this.DataWindowBtn.Size = new System.Drawing.Size(80, 24);
+        this.DataWindowBtn.TabIndex = 1;
+        this.DataWindowBtn.Text = "新デ=NuDAta";
+        this.DataWindowBtn.Click += new System.EventHandler(this.ShowDataWindow);
         // 
         // PointPanel
         // 
         this.PointPanel.Controls.Add(this.panel2);
-        this.PointPanel.Controls.Add(this.MinusBtn);
-        this.PointPanel.Controls.Add(this.PrevBtn);
-        this.PointPanel.Controls.Add(this.PlayBtn);
+        this.PointPanel.Controls.Add(this.BackwardBtn);
+        this.PointPanel.Controls.Add(this.LastBtn);
+        this.PointPanel.Controls.Add(this.FirstBtn);
         this.PointPanel.Controls.Add(this.NextBtn);
         this.PointPanel.Location = new System.Drawing.Point(251, 330);
         this.PointPanel.Name = "PointPanel";
@@ -1787,51 +1787,51 @@ public sealed class MainForm : System.Windows.Forms.Form
         // 
         this.panel2.BackColor = System.Drawing.SystemColors.Window;
         this.panel2.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D;
-        this.panel2.Controls.Add(this.OpeModeLabel);
+        this.panel2.Controls.Add(this.PositionLabel);
         this.panel2.Location = new System.Drawing.Point(70, 0);
         this.panel2.Name = "panel2";
         this.panel2.Size = new System.Drawing.Size(100, 24);
         this.panel2.TabIndex = 2;
         // 
-        // OpeModeLabel
+        // PositionLabel
         // 
-        this.OpeModeLabel.BackColor = System.Drawing.SystemColors.Window;
-        this.OpeModeLabel.Location = new System.Drawing.Point(8, 5);
-        this.OpeModeLabel.Name = "OpeModeLabel";
-        this.OpeModeLabel.Size = new System.Drawing.Size(80, 14);
-        this.OpeModeLabel.TabIndex = 0;
-        this.OpeModeLabel.Text = "..";
-        this.OpeModeLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
+        this.PositionLabel.BackColor = System.Drawing.SystemColors.Window;
+        this.PositionLabel.Location = new System.Drawing.Point(8, 5);
+        this.PositionLabel.Name = "PositionLabel";
+        this.PositionLabel.Size = new System.Drawing.Size(80, 14);
+        this.PositionLabel.TabIndex = 0;
+        this.PositionLabel.Text = "..";
+        this.PositionLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter;
         // 
-        // MinusBtn
+        // BackwardBtn
         // 
-        this.MinusBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
-        this.MinusBtn.Location = new System.Drawing.Point(38, 0);
-        this.MinusBtn.Name = "MinusBtn";
-        this.MinusBtn.Size = new System.Drawing.Size(28, 24);
-        this.MinusBtn.TabIndex = 1;
-        this.MinusBtn.Text = "<<";
-        this.MinusBtn.Click += new System.EventHandler(this.MinusBtnClick);
+        this.BackwardBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
+        this.BackwardBtn.Location = new System.Drawing.Point(38, 0);
+        this.BackwardBtn.Name = "BackwardBtn";
+        this.BackwardBtn.Size = new System.Drawing.Size(28, 24);
+        this.BackwardBtn.TabIndex = 1;
+        this.BackwardBtn.Text = "<<";
+        this.BackwardBtn.Click += new System.EventHandler(this.BackwardBtnClick);
         // 
-        // PrevBtn
+        // LastBtn
         // 
-        this.PrevBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
-        this.PrevBtn.Location = new System.Drawing.Point(203, 0);
-        this.PrevBtn.Name = "PrevBtn";
-        this.PrevBtn.Size = new System.Drawing.Size(28, 24);
-        this.PrevBtn.TabIndex = 4;
-        this.PrevBtn.Text = ">";
-        this.PrevBtn.Click += new System.EventHandler(this.PrevBtnClick);
+        this.LastBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
+        this.LastBtn.Location = new System.Drawing.Point(203, 0);
+        this.LastBtn.Name = "LastBtn";
+        this.LastBtn.Size = new System.Drawing.Size(28, 24);
+        this.LastBtn.TabIndex = 4;
+        this.LastBtn.Text = ">";
+        this.LastBtn.Click += new System.EventHandler(this.LastBtnClick);
         // 
-        // PlayBtn
+        // FirstBtn
         // 
-        this.PlayBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
-        this.PlayBtn.Location = new System.Drawing.Point(10, 0);
-        this.PlayBtn.Name = "PlayBtn";
-        this.PlayBtn.Size = new System.Drawing.Size(28, 24);
-        this.PlayBtn.TabIndex = 0;
-        this.PlayBtn.Text = "|<";
-        this.PlayBtn.Click += new System.EventHandler(this.PlayBtnClick);
+        this.FirstBtn.FlatStyle = System.Windows.Forms.FlatStyle.System;
+        this.FirstBtn.Location = new System.Drawing.Point(10, 0);
+        this.FirstBtn.Name = "FirstBtn";
+        this.FirstBtn.Size = new System.Drawing.Size(28, 24);
+        this.FirstBtn.TabIndex = 0;
+        this.FirstBtn.Text = "|<";
+        this.FirstBtn.Click += new System.EventHandler(this.FirstBtnClick);
         // 
         // NextBtn
         // 
@@ -1862,7 +1862,7 @@ public sealed class MainForm : System.Windows.Forms.Form
         this.ModeResetBtn.Size = new System.Drawing.Size(80, 24);
         this.ModeResetBtn.TabIndex = 2;
         this.ModeResetBtn.Text = "リセット";
-        this.ModeResetBtn.Click += new System.EventHandler(this.ResetModeResetBtnClick);
+        this.ModeResetBtn.Click += new System.EventHandler(this.ModeResetBtnClick);
         // 
         // MainForm
         // 

@@ -33,26 +33,26 @@ public class ChartDataTests : IDisposable
     [Fact]
     public void PagesStayBetweenOneAndThePageCount()
     {
-        chart.SetAreaInterval(10);
-        Assert.Equal(1, chart.GetDataPointCount());
+        chart.SetPointsPerPage(10);
+        Assert.Equal(1, chart.GetPageCount());
         chart.SetDataPoint(9, 0, 1f, false);
-        Assert.Equal(1, chart.GetDataPointCount());
+        Assert.Equal(1, chart.GetPageCount());
         chart.SetDataPoint(10, 0, 1f, false);
-        Assert.Equal(2, chart.GetDataPointCount());
+        Assert.Equal(2, chart.GetPageCount());
 
         chart.MoveBackward(false);
-        Assert.Equal(1, chart.GetDisplayPosition());
-        chart.SetDisplayPosition(5, false);
-        Assert.Equal(2, chart.GetDisplayPosition());
+        Assert.Equal(1, chart.GetCurrentPage());
+        chart.SetCurrentPage(5, false);
+        Assert.Equal(2, chart.GetCurrentPage());
         chart.MoveForward(false);
-        Assert.Equal(2, chart.GetDisplayPosition());
-        chart.SetDisplayPosition(0, false);
-        Assert.Equal(1, chart.GetDisplayPosition());
+        Assert.Equal(2, chart.GetCurrentPage());
+        chart.SetCurrentPage(0, false);
+        Assert.Equal(1, chart.GetCurrentPage());
 
-        chart.AutoResettingAxes(false);
+        chart.MoveToLast(false);
         chart.ClearDataPoints(false);
-        Assert.Equal(1, chart.GetDisplayPosition());
-        Assert.Equal(1, chart.GetDataPointCount());
+        Assert.Equal(1, chart.GetCurrentPage());
+        Assert.Equal(1, chart.GetPageCount());
     }
 
     [Fact]
@@ -90,13 +90,13 @@ public class ChartDataTests : IDisposable
     {
         // The plot is 100 by 100 from (50, 25); one page of 2 points spans its width.
         chart.Size = new Size(170, 150);
-        chart.SetAreaInterval(2);
+        chart.SetPointsPerPage(2);
         chart.AxisColor()[0] = Color.Red;
         chart.SetDataPoint(0, 0, 50f, false);
         chart.SetDataPoint(1, 0, 50f, false);
 
         Assert.Equal(Color.Red.ToArgb(), Pixel(chart, 100, 50));
-        chart.SetAxisHeight(200);
+        chart.SetMaxValue(200);
         Assert.NotEqual(Color.Red.ToArgb(), Pixel(chart, 100, 50));
         Assert.Equal(Color.Red.ToArgb(), Pixel(chart, 100, 75));
 

@@ -90,7 +90,7 @@ public class MainFormTests : IDisposable
     {
         for (int i = 0; i < count; i++)
         {
-            Click("ResettingFunction");
+            Click("AutoResettingTimerTick");
         }
     }
 
@@ -101,7 +101,7 @@ public class MainFormTests : IDisposable
 
     private string Position
     {
-        get { return Get<Label>("OpeModeLabel").Text; }
+        get { return Get<Label>("PositionLabel").Text; }
     }
 
     [Fact]
@@ -153,11 +153,11 @@ public class MainFormTests : IDisposable
     {
         Check("AutoResettingStopRB");
         Get<NumericUpDown>("PointNow").Value = 3;
-        Get<TextBox>("ZImaxTextBox").Text = "12.5";
-        Get<TextBox>("ModeAxisZTextBox").Text = "entered";
+        Get<TextBox>("AxisXTextBox").Text = "12.5";
+        Get<TextBox>("PointLabelTextBox").Text = "entered";
 
         // The Y box holds "high" and the Z box "37.2", as the designer leaves them.
-        Click("LogPaletteClick");
+        Click("ModeAxisApplyButtonClick");
 
         Assert.Equal(12.5f, Chart.GetDataPointValue(3, 0));
         Assert.True(float.IsNaN(Chart.GetDataPointValue(3, 1)));
@@ -165,7 +165,7 @@ public class MainFormTests : IDisposable
         Assert.Equal("entered", Chart.GetDataPointLabel(3));
 
         Get<CheckBox>("RangeZCB").Checked = false;
-        Click("LogPaletteClick");
+        Click("ModeAxisApplyButtonClick");
 
         Assert.True(float.IsNaN(Chart.GetDataPointValue(3, 2)));
     }
@@ -175,7 +175,7 @@ public class MainFormTests : IDisposable
     {
         Tick(30);
 
-        Click("ResetModeResetBtnClick");
+        Click("ModeResetBtnClick");
 
         Assert.Equal("1,1", Position);
         Assert.Throws<ArgumentOutOfRangeException>(() => Chart.GetDataPointLabel(0));
@@ -191,14 +191,14 @@ public class MainFormTests : IDisposable
         Tick(25);
         Assert.Equal("3,3", Position);
 
-        Click("PlayBtnClick");
+        Click("FirstBtnClick");
         Assert.Equal("1,3", Position);
         Assert.False(Get<CheckBox>("AutoResettingCB").Checked);
         Click("NextBtnClick");
         Assert.Equal("2,3", Position);
-        Click("MinusBtnClick");
+        Click("BackwardBtnClick");
         Assert.Equal("1,3", Position);
-        Click("PrevBtnClick");
+        Click("LastBtnClick");
         Assert.Equal("3,3", Position);
     }
 
@@ -210,7 +210,7 @@ public class MainFormTests : IDisposable
 
         Check("BigRB");
         Assert.Equal("1,3", Position);
-        Click("PrevBtnClick");
+        Click("LastBtnClick");
         Check("SmallRB");
 
         Assert.Equal("1,1", Position);
@@ -220,8 +220,8 @@ public class MainFormTests : IDisposable
     public void TheValueAndColourOptionsChangeWhatTheChartDraws()
     {
         Check("AutoResettingStopRB");
-        Get<TextBox>("ZImaxTextBox").Text = "0.5";
-        Click("LogPaletteClick");
+        Get<TextBox>("AxisXTextBox").Text = "0.5";
+        Click("ModeAxisApplyButtonClick");
         // The plot starts at (50, 25) and is 70 narrower and 50 lower than the chart.
         int y = 25 + (Chart.Height - 50) / 4;
 
@@ -241,15 +241,15 @@ public class MainFormTests : IDisposable
         Tick(2);
         Check("AutoResettingStopRB");
         Get<NumericUpDown>("PointNow").Value = 1;
-        Get<TextBox>("ModeAxisZTextBox").Text = "second";
-        Click("LogPaletteClick");
+        Get<TextBox>("PointLabelTextBox").Text = "second";
+        Click("ModeAxisApplyButtonClick");
         float first = Chart.GetDataPointValue(0, 2);
         string firstLabel = Chart.GetDataPointLabel(0);
         // A culture whose decimal separator is the comma between values.
         CultureInfo.CurrentCulture = new CultureInfo("de-DE");
 
         Assert.True((bool)Run("CreateMyFile", dataPath));
-        Click("ResetModeResetBtnClick");
+        Click("ModeResetBtnClick");
         Assert.True((bool)Run("CreateMyGraph", dataPath));
 
         Assert.Equal(first, Chart.GetDataPointValue(0, 2));
@@ -277,7 +277,7 @@ public class MainFormTests : IDisposable
 
         Click("ShowDataWindow");
         ChartData graph = Application.OpenForms.OfType<ChartWindow>().Single().Controls.OfType<ChartData>().Single();
-        Assert.Equal(1, graph.GetDataPointCount());
+        Assert.Equal(1, graph.GetPageCount());
         Assert.Equal(Chart.GetDataPointValue(2, 1), graph.GetDataPointValue(2, 1));
 
         Check("EightRB");
