@@ -24,10 +24,10 @@ Public Class DataChart
   Private _maxItems As Integer = 100
   Private _axisYIntervalItems As Integer = 10
   Private _axisXIntervalItems As Integer = 10
-  Private _captionColor As Color = Color.White
+  Private _plotBackColor As Color = Color.White
   Private _frameColor As Color = Color.White
-  Private _captionShadowColor As Color = Color.Black
-  Private _itemTextShadowColor As Color = Color.Black
+  Private _axisLineColor As Color = Color.Black
+  Private _legendTextColor As Color = Color.Black
   Private _axisYTextColor As Color = Color.Gray
   Private _axisXTextColor As Color = Color.Gray
   Private _axisYIntervalColor As Color = Color.LightGray
@@ -139,10 +139,10 @@ Public Class DataChart
       copy._maxItems = Math.Max(1, Me.itemTexts.Count)
       copy._axisYIntervalItems = Math.Max(1, Me.itemTexts.Count \ 10)
       copy._axisXIntervalItems = copy._axisYIntervalItems
-      copy._captionColor = Me._captionColor
+      copy._plotBackColor = Me._plotBackColor
       copy._frameColor = Me._frameColor
-      copy._captionShadowColor = Me._captionShadowColor
-      copy._itemTextShadowColor = Me._itemTextShadowColor
+      copy._axisLineColor = Me._axisLineColor
+      copy._legendTextColor = Me._legendTextColor
       copy._axisYTextColor = Me._axisYTextColor
       copy._axisXTextColor = Me._axisXTextColor
       copy._axisYIntervalColor = Me._axisYIntervalColor
@@ -284,12 +284,12 @@ Public Class DataChart
   ' Colours
   '----------------------------------------------------------------------------
   ' The plot background.
-  Public Property CaptionColor() As Color
+  Public Property PlotBackColor() As Color
     Get
-      Return Me._captionColor
+      Return Me._plotBackColor
     End Get
     Set(ByVal value As Color)
-      Me._captionColor = value
+      Me._plotBackColor = value
       Me.Invalidate()
     End Set
   End Property
@@ -306,23 +306,23 @@ Public Class DataChart
   End Property
 
   ' The axis lines round the plot.
-  Public Property CaptionShadowColor() As Color
+  Public Property AxisLineColor() As Color
     Get
-      Return Me._captionShadowColor
+      Return Me._axisLineColor
     End Get
     Set(ByVal value As Color)
-      Me._captionShadowColor = value
+      Me._axisLineColor = value
       Me.Invalidate()
     End Set
   End Property
 
   ' The legend text.
-  Public Property ItemTextShadowColor() As Color
+  Public Property LegendTextColor() As Color
     Get
-      Return Me._itemTextShadowColor
+      Return Me._legendTextColor
     End Get
     Set(ByVal value As Color)
-      Me._itemTextShadowColor = value
+      Me._legendTextColor = value
       Me.Invalidate()
     End Set
   End Property
@@ -407,7 +407,7 @@ Public Class DataChart
     Dim g As Graphics = e.Graphics
     g.Clear(Me._frameColor)
     Dim plot As New Rectangle(50, 25, Math.Max(1, Me.Width - 70), Math.Max(1, Me.Height - 50))
-    Using back As New SolidBrush(Me._captionColor)
+    Using back As New SolidBrush(Me._plotBackColor)
       g.FillRectangle(back, plot)
     End Using
     Dim first As Integer = (Me.page - 1) * Me._maxItems
@@ -437,7 +437,7 @@ Public Class DataChart
         g.DrawString((first + k).ToString(), Me.Font, text, x(k), plot.Bottom + 4, centred)
       Next k
     End Using
-    Using axis As New Pen(Me._captionShadowColor)
+    Using axis As New Pen(Me._axisLineColor)
       g.DrawRectangle(axis, plot)
     End Using
 
@@ -466,7 +466,7 @@ Public Class DataChart
     g.ResetClip()
 
     Dim legendX As Single = plot.Left
-    Using text As New SolidBrush(Me._itemTextShadowColor)
+    Using text As New SolidBrush(Me._legendTextColor)
       For series As Integer = 0 To Me.ItemSeriesCount - 1
         Using swatch As New SolidBrush(Me.seriesColors(series))
           g.FillRectangle(swatch, legendX, 8, 12, 10)

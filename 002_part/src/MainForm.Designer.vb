@@ -48,10 +48,10 @@ Partial Class MainForm
   Private labelItem As System.Windows.Forms.Label
   Private labelValue As System.Windows.Forms.Label
   Private textValueForItem As System.Windows.Forms.TextBox
-  Private label2Value As System.Windows.Forms.Label
-  Private text2ValueForItem As System.Windows.Forms.TextBox
-  Private label3Value As System.Windows.Forms.Label
-  Private label2Item As System.Windows.Forms.Label
+  Private labelSeries1Color As System.Windows.Forms.Label
+  Private text3ValueForSeries As System.Windows.Forms.TextBox
+  Private labelSeries2Color As System.Windows.Forms.Label
+  Private labelSeries3Color As System.Windows.Forms.Label
   Private WithEvents buttonSet As System.Windows.Forms.Button
   Private text2ValueForSeries As System.Windows.Forms.TextBox
   Private WithEvents checkSeries1 As System.Windows.Forms.CheckBox
@@ -73,7 +73,7 @@ Partial Class MainForm
   Private WithEvents buttonPreview As System.Windows.Forms.Button
   Private panelMoveButtons As System.Windows.Forms.Panel
   Private panelMoveTextBox As System.Windows.Forms.Panel
-  Private labelTextBox As System.Windows.Forms.Label
+  Private labelPosition As System.Windows.Forms.Label
   Private WithEvents buttonMovePrevious As System.Windows.Forms.Button
   Private WithEvents buttonMoveLast As System.Windows.Forms.Button
   Private WithEvents buttonMoveFirst As System.Windows.Forms.Button
@@ -142,10 +142,10 @@ Partial Class MainForm
     Me.labelItem = New System.Windows.Forms.Label()
     Me.labelValue = New System.Windows.Forms.Label()
     Me.textValueForItem = New System.Windows.Forms.TextBox()
-    Me.label2Value = New System.Windows.Forms.Label()
-    Me.text2ValueForItem = New System.Windows.Forms.TextBox()
-    Me.label3Value = New System.Windows.Forms.Label()
-    Me.label2Item = New System.Windows.Forms.Label()
+    Me.labelSeries1Color = New System.Windows.Forms.Label()
+    Me.text3ValueForSeries = New System.Windows.Forms.TextBox()
+    Me.labelSeries2Color = New System.Windows.Forms.Label()
+    Me.labelSeries3Color = New System.Windows.Forms.Label()
     Me.buttonSet = New System.Windows.Forms.Button()
     Me.text2ValueForSeries = New System.Windows.Forms.TextBox()
     Me.checkSeries1 = New System.Windows.Forms.CheckBox()
@@ -168,7 +168,7 @@ Partial Class MainForm
     Me.buttonPreview = New System.Windows.Forms.Button()
     Me.panelMoveButtons = New System.Windows.Forms.Panel()
     Me.panelMoveTextBox = New System.Windows.Forms.Panel()
-    Me.labelTextBox = New System.Windows.Forms.Label()
+    Me.labelPosition = New System.Windows.Forms.Label()
     Me.buttonMovePrevious = New System.Windows.Forms.Button()
     Me.buttonMoveLast = New System.Windows.Forms.Button()
     Me.buttonMoveFirst = New System.Windows.Forms.Button()
@@ -394,10 +394,10 @@ Partial Class MainForm
     Me.styleDataOverride.Controls.Add(Me.labelItem)
     Me.styleDataOverride.Controls.Add(Me.labelValue)
     Me.styleDataOverride.Controls.Add(Me.textValueForItem)
-    Me.styleDataOverride.Controls.Add(Me.label2Value)
-    Me.styleDataOverride.Controls.Add(Me.text2ValueForItem)
-    Me.styleDataOverride.Controls.Add(Me.label3Value)
-    Me.styleDataOverride.Controls.Add(Me.label2Item)
+    Me.styleDataOverride.Controls.Add(Me.labelSeries1Color)
+    Me.styleDataOverride.Controls.Add(Me.text3ValueForSeries)
+    Me.styleDataOverride.Controls.Add(Me.labelSeries2Color)
+    Me.styleDataOverride.Controls.Add(Me.labelSeries3Color)
     Me.styleDataOverride.Controls.Add(Me.buttonSet)
     Me.styleDataOverride.Controls.Add(Me.text2ValueForSeries)
     Me.styleDataOverride.Controls.Add(Me.checkSeries1)
@@ -439,35 +439,35 @@ Partial Class MainForm
     Me.textValueForItem.Size = New System.Drawing.Size(125, 19)
     Me.textValueForItem.TabIndex = 10
     Me.textValueForItem.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-    'label2Value
-    Me.label2Value.BackColor = System.Drawing.Color.Red
-    Me.label2Value.Location = New System.Drawing.Point(20, 32)
-    Me.label2Value.Name = "label2Value"
-    Me.label2Value.Size = New System.Drawing.Size(20, 5)
-    Me.label2Value.TabIndex = 0
-    Me.label2Value.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-    'text2ValueForItem
-    Me.text2ValueForItem.ImeMode = System.Windows.Forms.ImeMode.Disable
-    Me.text2ValueForItem.Location = New System.Drawing.Point(70, 75)
-    Me.text2ValueForItem.Name = "text2ValueForItem"
-    Me.text2ValueForItem.Size = New System.Drawing.Size(45, 19)
-    Me.text2ValueForItem.TabIndex = 8
-    Me.text2ValueForItem.Text = "-100.00"
-    Me.text2ValueForItem.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-    'label3Value
-    Me.label3Value.BackColor = System.Drawing.Color.Blue
-    Me.label3Value.Location = New System.Drawing.Point(20, 57)
-    Me.label3Value.Name = "label3Value"
-    Me.label3Value.Size = New System.Drawing.Size(20, 5)
-    Me.label3Value.TabIndex = 3
-    Me.label3Value.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
-    'label2Item
-    Me.label2Item.BackColor = System.Drawing.Color.Green
-    Me.label2Item.Location = New System.Drawing.Point(20, 82)
-    Me.label2Item.Name = "label2Item"
-    Me.label2Item.Size = New System.Drawing.Size(20, 5)
-    Me.label2Item.TabIndex = 6
-    Me.label2Item.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+    'labelSeries1Color
+    Me.labelSeries1Color.BackColor = System.Drawing.Color.Red
+    Me.labelSeries1Color.Location = New System.Drawing.Point(20, 32)
+    Me.labelSeries1Color.Name = "labelSeries1Color"
+    Me.labelSeries1Color.Size = New System.Drawing.Size(20, 5)
+    Me.labelSeries1Color.TabIndex = 0
+    Me.labelSeries1Color.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+    'text3ValueForSeries
+    Me.text3ValueForSeries.ImeMode = System.Windows.Forms.ImeMode.Disable
+    Me.text3ValueForSeries.Location = New System.Drawing.Point(70, 75)
+    Me.text3ValueForSeries.Name = "text3ValueForSeries"
+    Me.text3ValueForSeries.Size = New System.Drawing.Size(45, 19)
+    Me.text3ValueForSeries.TabIndex = 8
+    Me.text3ValueForSeries.Text = "-100.00"
+    Me.text3ValueForSeries.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+    'labelSeries2Color
+    Me.labelSeries2Color.BackColor = System.Drawing.Color.Blue
+    Me.labelSeries2Color.Location = New System.Drawing.Point(20, 57)
+    Me.labelSeries2Color.Name = "labelSeries2Color"
+    Me.labelSeries2Color.Size = New System.Drawing.Size(20, 5)
+    Me.labelSeries2Color.TabIndex = 3
+    Me.labelSeries2Color.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+    'labelSeries3Color
+    Me.labelSeries3Color.BackColor = System.Drawing.Color.Green
+    Me.labelSeries3Color.Location = New System.Drawing.Point(20, 82)
+    Me.labelSeries3Color.Name = "labelSeries3Color"
+    Me.labelSeries3Color.Size = New System.Drawing.Size(20, 5)
+    Me.labelSeries3Color.TabIndex = 6
+    Me.labelSeries3Color.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     'buttonSet
     Me.buttonSet.FlatStyle = System.Windows.Forms.FlatStyle.System
     Me.buttonSet.Location = New System.Drawing.Point(265, 64)
@@ -636,19 +636,19 @@ Partial Class MainForm
     'panelMoveTextBox
     Me.panelMoveTextBox.BackColor = System.Drawing.SystemColors.Window
     Me.panelMoveTextBox.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-    Me.panelMoveTextBox.Controls.Add(Me.labelTextBox)
+    Me.panelMoveTextBox.Controls.Add(Me.labelPosition)
     Me.panelMoveTextBox.Location = New System.Drawing.Point(70, 0)
     Me.panelMoveTextBox.Name = "panelMoveTextBox"
     Me.panelMoveTextBox.Size = New System.Drawing.Size(100, 24)
     Me.panelMoveTextBox.TabIndex = 2
-    'labelTextBox
-    Me.labelTextBox.BackColor = System.Drawing.SystemColors.Window
-    Me.labelTextBox.Location = New System.Drawing.Point(8, 5)
-    Me.labelTextBox.Name = "labelTextBox"
-    Me.labelTextBox.Size = New System.Drawing.Size(80, 14)
-    Me.labelTextBox.TabIndex = 0
-    Me.labelTextBox.Text = "1 / 1"
-    Me.labelTextBox.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+    'labelPosition
+    Me.labelPosition.BackColor = System.Drawing.SystemColors.Window
+    Me.labelPosition.Location = New System.Drawing.Point(8, 5)
+    Me.labelPosition.Name = "labelPosition"
+    Me.labelPosition.Size = New System.Drawing.Size(80, 14)
+    Me.labelPosition.TabIndex = 0
+    Me.labelPosition.Text = "1 / 1"
+    Me.labelPosition.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
     'buttonMovePrevious
     Me.buttonMovePrevious.FlatStyle = System.Windows.Forms.FlatStyle.System
     Me.buttonMovePrevious.Location = New System.Drawing.Point(38, 0)

@@ -16,9 +16,9 @@ Public NotInheritable Class MainForm
   ''' <summary>
   ''' Current value of each simulated series. The starts 50, 0 and -50 spread the three lines apart.
   ''' </summary>
-  Private random1 As Single = 50
-  Private random2 As Single
-  Private random3 As Single = -50
+  Private value1 As Single = 50
+  Private value2 As Single
+  Private value3 As Single = -50
   ''' <summary>
   ''' Next item slot the timer writes, and the number of items Save writes.
   ''' </summary>
@@ -196,7 +196,7 @@ Public NotInheritable Class MainForm
                 ' Each Series line is the item text, a tab, then the comma-separated series
                 ' values, e.g. "A<tab>1.5,,-3". A line with no tab makes keyVal(1) throw, which
                 ' the Catch turns into a failed load.
-                Dim keyVal As String() = line.Split(ChrW(&H9))
+                Dim keyVal As String() = line.Split(ControlChars.Tab)
                 Dim dataValues As String() = keyVal(1).Split(","c)
 
                 ' Only the first Series line can widen ItemSeriesCount, and here it never shrinks.
@@ -304,7 +304,7 @@ Public NotInheritable Class MainForm
         ' データ
         For itemIndex As Integer = 0 To Me.currentItemIndex - 1
           Dim keyValue As String
-          keyValue = Me.vcg.GetItemText(itemIndex) & ChrW(&H9)
+          keyValue = Me.vcg.GetItemText(itemIndex) & ControlChars.Tab
           For seriesIndex As Integer = 0 To Me.vcg.ItemSeriesCount - 1
             Dim value As Single = Me.vcg.GetValue(itemIndex, seriesIndex)
 
@@ -358,13 +358,13 @@ Public NotInheritable Class MainForm
   ' 表示位置の更新
   '----------------------------------------------------------------------------
   Private Sub UpdateDisplay()
-    Me.labelTextBox.Text = Me.vcg.CurrentPage.ToString() & " / " & Me.vcg.PageCount.ToString()
+    Me.labelPosition.Text = Me.vcg.CurrentPage.ToString() & " / " & Me.vcg.PageCount.ToString()
   End Sub
 
   '----------------------------------------------------------------------------
   ' 自動更新データ（± 100の範囲）
   '----------------------------------------------------------------------------
-  Private Sub VG_Update()
+  Private Sub GenerateWideData()
     Try
       ' Random.Next excludes its upper bound, so with -9 and 11 the whole part is -9 to 10.
       ' NextDouble minus NextDouble adds a fraction in (-1, 1). A step therefore lies in (-10,
@@ -373,45 +373,45 @@ Public NotInheritable Class MainForm
       Dim delta2 As Single = CSng(Me.rnd.Next(Me.rndMinValue2, Me.rndNextRange2) + Me.rnd.NextDouble() - Me.rnd.NextDouble())
       Dim delta3 As Single = CSng(Me.rnd.Next(Me.rndMinValue3, Me.rndNextRange3) + Me.rnd.NextDouble() - Me.rnd.NextDouble())
 
-      Me.random1 += delta1
-      Me.random2 += delta2
-      Me.random3 += delta3
+      Me.value1 += delta1
+      Me.value2 += delta2
+      Me.value3 += delta3
 
       ' Rounding keeps the stored and saved text short, e.g. 53.4567 becomes 53.46.
-      Me.random1 = CSng(Math.Round(Me.random1, 2))
-      Me.random2 = CSng(Math.Round(Me.random2, 2))
-      Me.random3 = CSng(Math.Round(Me.random3, 2))
+      Me.value1 = CSng(Math.Round(Me.value1, 2))
+      Me.value2 = CSng(Math.Round(Me.value2, 2))
+      Me.value3 = CSng(Math.Round(Me.value3, 2))
 
       ' At ±70 the value is pushed back by a whole 9 to 35 and its step bound flips. The series
       ' then drifts down after a top hit, or up after a bottom hit, until it reaches the other
       ' edge. For example 71.2 with a push of 20 becomes 51.2, and later steps use -9 to 6.
-      If Me.random1 <= -70.0F Then
-        Me.random1 += Me.rnd.Next(9, 36)
+      If Me.value1 <= -70.0F Then
+        Me.value1 += Me.rnd.Next(9, 36)
         Me.rndNextRange1 = 11
-      ElseIf 70.0F <= Me.random1 Then
-        Me.random1 -= Me.rnd.Next(9, 36)
+      ElseIf 70.0F <= Me.value1 Then
+        Me.value1 -= Me.rnd.Next(9, 36)
         Me.rndNextRange1 = 7
       End If
 
-      If Me.random2 <= -70.0F Then
-        Me.random2 += Me.rnd.Next(9, 36)
+      If Me.value2 <= -70.0F Then
+        Me.value2 += Me.rnd.Next(9, 36)
         Me.rndNextRange2 = 11
-      ElseIf 70.0F <= Me.random2 Then
-        Me.random2 -= Me.rnd.Next(9, 36)
+      ElseIf 70.0F <= Me.value2 Then
+        Me.value2 -= Me.rnd.Next(9, 36)
         Me.rndNextRange2 = 7
       End If
 
-      If Me.random3 <= -70.0F Then
-        Me.random3 += Me.rnd.Next(9, 36)
+      If Me.value3 <= -70.0F Then
+        Me.value3 += Me.rnd.Next(9, 36)
         Me.rndNextRange3 = 11
-      ElseIf 70.0F <= Me.random3 Then
-        Me.random3 -= Me.rnd.Next(9, 36)
+      ElseIf 70.0F <= Me.value3 Then
+        Me.value3 -= Me.rnd.Next(9, 36)
         Me.rndNextRange3 = 7
       End If
 
-      Me.vcg.SetValue(Me.currentItemIndex, 0, Me.random1, False)
-      Me.vcg.SetValue(Me.currentItemIndex, 1, Me.random2, False)
-      Me.vcg.SetValue(Me.currentItemIndex, 2, Me.random3, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 0, Me.value1, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 1, Me.value2, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 2, Me.value3, False)
       Me.vcg.SetItemText(Me.currentItemIndex, DateTime.Now.ToString(""), False)
 
       If Me.checkDataLastItemOnly.Checked Then
@@ -431,7 +431,7 @@ Public NotInheritable Class MainForm
   '----------------------------------------------------------------------------
   ' 自動更新データ（± 1の範囲）
   '----------------------------------------------------------------------------
-  Private Sub VG_Update2()
+  Private Sub GenerateNarrowData()
     Try
       Dim delta1 As Single = CSng(Me.rnd.NextDouble() - Me.rnd.NextDouble())
       Dim delta2 As Single = CSng(Me.rnd.NextDouble() - Me.rnd.NextDouble())
@@ -439,38 +439,38 @@ Public NotInheritable Class MainForm
 
       ' Each step is under 0.1 in size, since the difference of two NextDouble values lies in (-1,
       ' 1).
-      Me.random1 += delta1 * 0.1F
-      Me.random2 += delta2 * 0.1F
-      Me.random3 += delta3 * 0.1F
+      Me.value1 += delta1 * 0.1F
+      Me.value2 += delta2 * 0.1F
+      Me.value3 += delta3 * 0.1F
 
       ' Past ±0.7 the value is reflected just inside the edge, e.g. 0.68 + 0.3 * 0.1 = 0.71
       ' becomes 0.7 - 0.03 = 0.67. A value left over from the ±100 mode, such as 50, is pulled to
       ' about 0.7 on the first tick.
-      If Me.random1 <= -0.7F Then
-        Me.random1 = -0.7F - delta1 * 0.1F
-      ElseIf 0.7F <= Me.random1 Then
-        Me.random1 = 0.7F - delta1 * 0.1F
+      If Me.value1 <= -0.7F Then
+        Me.value1 = -0.7F - delta1 * 0.1F
+      ElseIf 0.7F <= Me.value1 Then
+        Me.value1 = 0.7F - delta1 * 0.1F
       End If
 
-      If Me.random2 <= -0.7F Then
-        Me.random2 = -0.7F - delta2 * 0.1F
-      ElseIf 0.7F <= Me.random2 Then
-        Me.random2 = 0.7F - delta2 * 0.1F
+      If Me.value2 <= -0.7F Then
+        Me.value2 = -0.7F - delta2 * 0.1F
+      ElseIf 0.7F <= Me.value2 Then
+        Me.value2 = 0.7F - delta2 * 0.1F
       End If
 
-      If Me.random3 <= -0.7F Then
-        Me.random3 = -0.7F - delta3 * 0.1F
-      ElseIf 0.7F <= Me.random3 Then
-        Me.random3 = 0.7F - delta3 * 0.1F
+      If Me.value3 <= -0.7F Then
+        Me.value3 = -0.7F - delta3 * 0.1F
+      ElseIf 0.7F <= Me.value3 Then
+        Me.value3 = 0.7F - delta3 * 0.1F
       End If
 
-      Me.random1 = CSng(Math.Round(Me.random1, 4))
-      Me.random2 = CSng(Math.Round(Me.random2, 4))
-      Me.random3 = CSng(Math.Round(Me.random3, 4))
+      Me.value1 = CSng(Math.Round(Me.value1, 4))
+      Me.value2 = CSng(Math.Round(Me.value2, 4))
+      Me.value3 = CSng(Math.Round(Me.value3, 4))
 
-      Me.vcg.SetValue(Me.currentItemIndex, 0, Me.random1, False)
-      Me.vcg.SetValue(Me.currentItemIndex, 1, Me.random2, False)
-      Me.vcg.SetValue(Me.currentItemIndex, 2, Me.random3, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 0, Me.value1, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 1, Me.value2, False)
+      Me.vcg.SetValue(Me.currentItemIndex, 2, Me.value3, False)
       Me.vcg.SetItemText(Me.currentItemIndex, DateTime.Now.ToString(""), False)
 
       If Me.checkDataLastItemOnly.Checked Then
@@ -615,8 +615,7 @@ Public NotInheritable Class MainForm
   ' 系列3の有効化
   '----------------------------------------------------------------------------
   Private Sub checkSeries3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkSeries3.CheckedChanged
-    ' The series 3 value box is text2ValueForItem, which buttonSet reads for series index 2.
-    Me.text2ValueForItem.Enabled = Me.checkSeries3.Checked
+    Me.text3ValueForSeries.Enabled = Me.checkSeries3.Checked
   End Sub
 
   '----------------------------------------------------------------------------
@@ -673,9 +672,9 @@ Public NotInheritable Class MainForm
 
     '系列3設定
 
-    If Me.text2ValueForItem.Enabled Then
+    If Me.text3ValueForSeries.Enabled Then
       Try
-        Me.vcg.SetValue(System.Convert.ToInt32(Fix(Me.numericItemIndex.Value)), 2, Single.Parse(Me.text2ValueForItem.Text), False)
+        Me.vcg.SetValue(System.Convert.ToInt32(Fix(Me.numericItemIndex.Value)), 2, Single.Parse(Me.text3ValueForSeries.Text), False)
       Catch
         Me.vcg.SetValue(System.Convert.ToInt32(Fix(Me.numericItemIndex.Value)), 2, False)
       End Try
@@ -706,9 +705,9 @@ Public NotInheritable Class MainForm
     Me.UpdateDisplay()
 
     ' Seeds return to the field start values, while the drift bounds keep their current values.
-    Me.random1 = 50
-    Me.random2 = 0
-    Me.random3 = -50
+    Me.value1 = 50
+    Me.value2 = 0
+    Me.value3 = -50
   End Sub
 
   '----------------------------------------------------------------------------
@@ -814,10 +813,10 @@ Public NotInheritable Class MainForm
       Me.vcg.ItemSeriesColor(1) = Color.Blue
       Me.vcg.ItemSeriesColor(2) = Color.Green
 
-      Me.vcg.CaptionColor = Color.White
+      Me.vcg.PlotBackColor = Color.White
       Me.vcg.FrameColor = Color.White
-      Me.vcg.CaptionShadowColor = Color.Black
-      Me.vcg.ItemTextShadowColor = Color.Black
+      Me.vcg.AxisLineColor = Color.Black
+      Me.vcg.LegendTextColor = Color.Black
       Me.vcg.AxisYTextColor = Color.Gray
       Me.vcg.AxisXTextColor = Color.Gray
       Me.vcg.AxisYIntervalColor = Color.LightGray
@@ -828,10 +827,10 @@ Public NotInheritable Class MainForm
       Me.vcg.ItemSeriesColor(1) = Color.Cyan
       Me.vcg.ItemSeriesColor(2) = Color.Lime
 
-      Me.vcg.CaptionColor = Color.Black
+      Me.vcg.PlotBackColor = Color.Black
       Me.vcg.FrameColor = Color.Blue
-      Me.vcg.CaptionShadowColor = Color.White
-      Me.vcg.ItemTextShadowColor = Color.White
+      Me.vcg.AxisLineColor = Color.White
+      Me.vcg.LegendTextColor = Color.White
       Me.vcg.AxisYTextColor = Color.White
       Me.vcg.AxisXTextColor = Color.White
       Me.vcg.AxisYIntervalColor = Color.Silver
@@ -839,9 +838,9 @@ Public NotInheritable Class MainForm
     End If
 
     ' The swatches next to the manual value boxes follow the series colours.
-    Me.label2Value.BackColor = Me.vcg.ItemSeriesColor(0)
-    Me.label3Value.BackColor = Me.vcg.ItemSeriesColor(1)
-    Me.label2Item.BackColor = Me.vcg.ItemSeriesColor(2)
+    Me.labelSeries1Color.BackColor = Me.vcg.ItemSeriesColor(0)
+    Me.labelSeries2Color.BackColor = Me.vcg.ItemSeriesColor(1)
+    Me.labelSeries3Color.BackColor = Me.vcg.ItemSeriesColor(2)
 
   End Sub
 
@@ -902,9 +901,9 @@ Public NotInheritable Class MainForm
     ' The generator follows the value range so values fit the axis. Switching the range mid-run
     ' takes effect on the next tick.
     If Me.radioValueRange1.Checked Then
-      Me.VG_Update()
+      Me.GenerateWideData()
     Else
-      Me.VG_Update2()
+      Me.GenerateNarrowData()
     End If
   End Sub
 

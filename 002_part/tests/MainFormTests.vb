@@ -52,7 +52,7 @@ Public Class MainFormTests
 
   Private ReadOnly Property Position() As String
     Get
-      Return Me.Member(Of Label)("labelTextBox").Text
+      Return Me.Member(Of Label)("labelPosition").Text
     End Get
   End Property
 
@@ -168,7 +168,7 @@ Public Class MainFormTests
 
     Assert.Equal(1.0F, Me.Chart.MaxValue)
     Assert.Equal(-1.0F, Me.Chart.MinValue)
-    Assert.Equal(Color.Black, Me.Chart.CaptionColor)
+    Assert.Equal(Color.Black, Me.Chart.PlotBackColor)
     Assert.Equal(Color.Magenta, Me.Chart.ItemSeriesColor(0))
     Assert.False(Me.Chart.CrossBorder)
   End Sub

@@ -145,7 +145,7 @@ Public Class ChartPanel
     ' The plot background.
     Public WriteOnly Property GraphBackColor() As System.Drawing.Color
         Set(ByVal value As System.Drawing.Color)
-            CaptionColor = value
+            PlotBackColor = value
         End Set
     End Property
 
@@ -159,14 +159,14 @@ Public Class ChartPanel
     ' The axis lines round the plot.
     Public WriteOnly Property GridColor() As System.Drawing.Color
         Set(ByVal value As System.Drawing.Color)
-            CaptionShadowColor = value
+            AxisLineColor = value
         End Set
     End Property
 
     ' The legend text.
     Public WriteOnly Property AxisColor() As System.Drawing.Color
         Set(ByVal value As System.Drawing.Color)
-            ItemTextShadowColor = value
+            LegendTextColor = value
         End Set
     End Property
 

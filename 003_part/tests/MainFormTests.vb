@@ -171,7 +171,7 @@ Public Class MainFormTests
 
         Assert.Equal(1.0F, Chart.MaxValue)
         Assert.Equal(-1.0F, Chart.MinValue)
-        Assert.Equal(Color.Black, Chart.CaptionColor)
+        Assert.Equal(Color.Black, Chart.PlotBackColor)
         Assert.Equal(Color.Magenta, Chart.Color(0))
         Assert.False(Chart.CrossBorder)
     End Sub
