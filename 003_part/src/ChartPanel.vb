@@ -1,6 +1,6 @@
 ''' <summary>
-''' 003's chart: 002's DataChart under 003's member names. Points are DataChart's items, a
-''' point's percent is a series value and its data is the item text; an index is a page.
+''' 003's chart: 002's DataChart, with 003's names for its series, values, repaint and paging. A
+''' point's percent is a series value.
 ''' </summary>
 Public Class ChartPanel
     Inherits DataChart
@@ -41,16 +41,8 @@ Public Class ChartPanel
         SetValue(index, series, redraw)
     End Sub
 
-    Public Sub Set_Data(ByVal index As Integer, ByVal text As String, ByVal redraw As Boolean)
-        SetItemText(index, text, redraw)
-    End Sub
-
     Public Function Get_Percent(ByVal index As Integer, ByVal series As Integer) As Single
         Return GetValue(index, series)
-    End Function
-
-    Public Function Get_Data(ByVal index As Integer) As String
-        Return GetItemText(index)
     End Function
 
     Public Sub Reset(ByVal redraw As Boolean)
@@ -76,126 +68,5 @@ Public Class ChartPanel
     Public Sub Move_Last(ByVal redraw As Boolean)
         MoveLast(redraw)
     End Sub
-
-    Public Sub Move_Index(ByVal index As Integer, ByVal redraw As Boolean)
-        MoveTo(index, redraw)
-    End Sub
-
-    Public ReadOnly Property Current_Index() As Integer
-        Get
-            Return CurrentPage
-        End Get
-    End Property
-
-    Public ReadOnly Property Data_Count() As Integer
-        Get
-            Return PageCount
-        End Get
-    End Property
-
-    ' The value at the top of the plot.
-    Public WriteOnly Property Vmax_Default() As Single
-        Set(ByVal value As Single)
-            MaxValue = value
-        End Set
-    End Property
-
-    ' The value at the bottom of the plot.
-    Public WriteOnly Property Vmin_Default() As Single
-        Set(ByVal value As Single)
-            MinValue = value
-        End Set
-    End Property
-
-    ' The value step between grid lines.
-    Public WriteOnly Property HighValue() As Single
-        Set(ByVal value As Single)
-            AxisYIntervalValue = value
-        End Set
-    End Property
-
-    ' The value step between value labels.
-    Public WriteOnly Property DragValue() As Single
-        Set(ByVal value As Single)
-            AxisXIntervalValue = value
-        End Set
-    End Property
-
-    ' The number of points on a page.
-    Public WriteOnly Property Imax_Default() As Integer
-        Set(ByVal value As Integer)
-            MaxItems = value
-        End Set
-    End Property
-
-    ' The point step between grid lines.
-    Public WriteOnly Property Imin_Default() As Integer
-        Set(ByVal value As Integer)
-            AxisYIntervalItems = value
-        End Set
-    End Property
-
-    ' The point step between point labels.
-    Public WriteOnly Property Istep_Default() As Integer
-        Set(ByVal value As Integer)
-            AxisXIntervalItems = value
-        End Set
-    End Property
-
-    ' The plot background.
-    Public WriteOnly Property GraphBackColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            PlotBackColor = value
-        End Set
-    End Property
-
-    ' The margin around the plot.
-    Public WriteOnly Property PaintColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            FrameColor = value
-        End Set
-    End Property
-
-    ' The axis lines round the plot.
-    Public WriteOnly Property GridColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            AxisLineColor = value
-        End Set
-    End Property
-
-    ' The legend text.
-    Public WriteOnly Property AxisColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            LegendTextColor = value
-        End Set
-    End Property
-
-    ' The value labels.
-    Public WriteOnly Property SelectColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            AxisYTextColor = value
-        End Set
-    End Property
-
-    ' The point labels.
-    Public WriteOnly Property HideColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            AxisXTextColor = value
-        End Set
-    End Property
-
-    ' The value grid lines.
-    Public WriteOnly Property DragColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            AxisYIntervalColor = value
-        End Set
-    End Property
-
-    ' The point grid lines.
-    Public WriteOnly Property HighColor() As System.Drawing.Color
-        Set(ByVal value As System.Drawing.Color)
-            AxisXIntervalColor = value
-        End Set
-    End Property
 
 End Class

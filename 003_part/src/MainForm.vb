@@ -40,7 +40,7 @@ Public NotInheritable Class MainForm
     End Sub
 
     Private Sub ShowPosition()
-        label8.Text = _MainGraph.Current_Index.ToString() & TextDecoder.Decode(-1203083982) & _MainGraph.Data_Count.ToString()
+        label8.Text = _MainGraph.CurrentPage.ToString() & TextDecoder.Decode(-1203083982) & _MainGraph.PageCount.ToString()
     End Sub
 
     ''' <summary>
@@ -58,9 +58,9 @@ Public NotInheritable Class MainForm
             lX_i1 += dx
             lY_i1 += dy
             lZ_i1 += dz
-            lX_i1 = CSng(Math.Round(CDbl(lX_i1), 2))
-            lY_i1 = CSng(Math.Round(CDbl(lY_i1), 2))
-            lZ_i1 = CSng(Math.Round(CDbl(lZ_i1), 2))
+            lX_i1 = CSng(Math.Round(lX_i1, 2))
+            lY_i1 = CSng(Math.Round(lY_i1, 2))
+            lZ_i1 = CSng(Math.Round(lZ_i1, 2))
             ' Past ±70 the value is thrown back by 9 to 35 and the drift turns toward the other
             ' side. For example, 72.40 with a throw of 20 becomes 52.40, and sign_x1 becomes 7.
             If lX_i1 <= -70.0F Then
@@ -87,7 +87,7 @@ Public NotInheritable Class MainForm
             _MainGraph.Set_Percent(current_index, 0, lX_i1, False)
             _MainGraph.Set_Percent(current_index, 1, lY_i1, False)
             _MainGraph.Set_Percent(current_index, 2, lZ_i1, False)
-            _MainGraph.Set_Data(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
+            _MainGraph.SetItemText(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
             ' While this box is checked, the view follows the newest point. The first, previous
             ' and next buttons clear it so the next tick does not jump back.
             If checkBoxResetData.Checked Then
@@ -129,13 +129,13 @@ Public NotInheritable Class MainForm
             End If
             ' Rounding comes after the clamp here, while the wide walk rounds before its bounds
             ' check.
-            lX_i1 = CSng(Math.Round(CDbl(lX_i1), 4))
-            lY_i1 = CSng(Math.Round(CDbl(lY_i1), 4))
-            lZ_i1 = CSng(Math.Round(CDbl(lZ_i1), 4))
+            lX_i1 = CSng(Math.Round(lX_i1, 4))
+            lY_i1 = CSng(Math.Round(lY_i1, 4))
+            lZ_i1 = CSng(Math.Round(lZ_i1, 4))
             _MainGraph.Set_Percent(current_index, 0, lX_i1, False)
             _MainGraph.Set_Percent(current_index, 1, lY_i1, False)
             _MainGraph.Set_Percent(current_index, 2, lZ_i1, False)
-            _MainGraph.Set_Data(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
+            _MainGraph.SetItemText(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
             If checkBoxResetData.Checked Then
                 _MainGraph.Move_Last(False)
             End If
@@ -247,7 +247,7 @@ Public NotInheritable Class MainForm
                 For series As Integer = 0 To Math.Min(values.Length, _MainGraph.Series) - 1
                     If values(series) <> String.Empty Then _MainGraph.Set_Percent(index, series, Single.Parse(values(series), Globalization.CultureInfo.InvariantCulture), False)
                 Next series
-                _MainGraph.Set_Data(index, fields(0), False)
+                _MainGraph.SetItemText(index, fields(0), False)
                 index += 1
             Next node
             Return True
@@ -278,7 +278,7 @@ Public NotInheritable Class MainForm
                         Dim value As Single = _MainGraph.Get_Percent(index, series)
                         values(series) = If(Single.IsNaN(value), String.Empty, value.ToString(Globalization.CultureInfo.InvariantCulture))
                     Next series
-                    writer.WriteElementString("Series", _MainGraph.Get_Data(index) & ControlChars.Tab & String.Join(",", values))
+                    writer.WriteElementString("Series", _MainGraph.GetItemText(index) & ControlChars.Tab & String.Join(",", values))
                 Next index
                 writer.WriteEndDocument()
             End Using
@@ -423,7 +423,7 @@ Public NotInheritable Class MainForm
         End If
 
         ' Unlike the timer path, this leaves current_index unchanged.
-        _MainGraph.Set_Data(index, textBox3.Text, False)
+        _MainGraph.SetItemText(index, textBox3.Text, False)
 
         If checkBoxResetData.Checked = True Then
             _MainGraph.Move_Last(False)
@@ -513,35 +513,35 @@ Public NotInheritable Class MainForm
             _MainGraph.Color(1) = Color.Blue
             _MainGraph.Color(2) = Color.Green
 
-            _MainGraph.GraphBackColor = Color.White
-            _MainGraph.PaintColor = Color.White
+            _MainGraph.PlotBackColor = Color.White
+            _MainGraph.FrameColor = Color.White
 
 
-            _MainGraph.GridColor = Color.Black
-            _MainGraph.AxisColor = Color.Black
+            _MainGraph.AxisLineColor = Color.Black
+            _MainGraph.LegendTextColor = Color.Black
 
 
-            _MainGraph.SelectColor = Color.Gray
-            _MainGraph.HideColor = Color.Gray
+            _MainGraph.AxisYTextColor = Color.Gray
+            _MainGraph.AxisXTextColor = Color.Gray
 
-            _MainGraph.DragColor = Color.LightGray
-            _MainGraph.HighColor = Color.LightGray
+            _MainGraph.AxisYIntervalColor = Color.LightGray
+            _MainGraph.AxisXIntervalColor = Color.LightGray
         Else
             _MainGraph.Color(0) = Color.Magenta
             _MainGraph.Color(1) = Color.Cyan
             _MainGraph.Color(2) = Color.Lime
-            _MainGraph.GraphBackColor = Color.Black
-            _MainGraph.PaintColor = Color.Blue
+            _MainGraph.PlotBackColor = Color.Black
+            _MainGraph.FrameColor = Color.Blue
 
 
-            _MainGraph.GridColor = Color.White
-            _MainGraph.AxisColor = Color.White
+            _MainGraph.AxisLineColor = Color.White
+            _MainGraph.LegendTextColor = Color.White
 
-            _MainGraph.SelectColor = Color.White
-            _MainGraph.HideColor = Color.White
+            _MainGraph.AxisYTextColor = Color.White
+            _MainGraph.AxisXTextColor = Color.White
 
-            _MainGraph.DragColor = Color.Silver
-            _MainGraph.HighColor = Color.Silver
+            _MainGraph.AxisYIntervalColor = Color.Silver
+            _MainGraph.AxisXIntervalColor = Color.Silver
         End If
         ' The swatches beside the three entry boxes follow the series colors.
         label6.BackColor = _MainGraph.Color(0)
@@ -554,20 +554,20 @@ Public NotInheritable Class MainForm
         If Me.radioValueRange1.Checked = False Then radioButton12.Checked = True
 
         If Me.radioValueRange1.Checked = True Then
-            _MainGraph.Vmax_Default = 100.0F
-            _MainGraph.Vmin_Default = -100.0F
+            _MainGraph.MaxValue = 100.0F
+            _MainGraph.MinValue = -100.0F
 
-            ' HighValue and DragValue stay at a fifth of the maximum in both ranges: 20 of 100,
-            ' and 0.2 of 1.
-            _MainGraph.HighValue = 20.0F
-            _MainGraph.DragValue = 20.0F
+            ' AxisYIntervalValue and AxisXIntervalValue stay at a fifth of the maximum in both ranges:
+            ' 20 of 100, and 0.2 of 1.
+            _MainGraph.AxisYIntervalValue = 20.0F
+            _MainGraph.AxisXIntervalValue = 20.0F
 
         Else
-            _MainGraph.Vmax_Default = 1.0F
-            _MainGraph.Vmin_Default = -1.0F
+            _MainGraph.MaxValue = 1.0F
+            _MainGraph.MinValue = -1.0F
 
-            _MainGraph.HighValue = 0.2F
-            _MainGraph.DragValue = 0.2F
+            _MainGraph.AxisYIntervalValue = 0.2F
+            _MainGraph.AxisXIntervalValue = 0.2F
         End If
 
     End Sub
@@ -575,18 +575,18 @@ Public NotInheritable Class MainForm
     Private Sub radioItemRange1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles radioItemRange1.CheckedChanged
         If Me.radioItemRange1.Checked = False Then radioButton10.Checked = True
         If Me.radioItemRange1.Checked = True Then
-            _MainGraph.Imax_Default = 100
-            _MainGraph.Imin_Default = 10
-            _MainGraph.Istep_Default = 10
+            _MainGraph.MaxItems = 100
+            _MainGraph.AxisYIntervalItems = 10
+            _MainGraph.AxisXIntervalItems = 10
         Else
-            _MainGraph.Imax_Default = 10
-            _MainGraph.Imin_Default = 1
-            _MainGraph.Istep_Default = 1
+            _MainGraph.MaxItems = 10
+            _MainGraph.AxisYIntervalItems = 1
+            _MainGraph.AxisXIntervalItems = 1
         End If
 
         ' Keeps the current index from lying past the data count after the item range changes.
-        If _MainGraph.Data_Count < _MainGraph.Current_Index Then
-            _MainGraph.Move_Index(_MainGraph.Data_Count, True)
+        If _MainGraph.PageCount < _MainGraph.CurrentPage Then
+            _MainGraph.MoveTo(_MainGraph.PageCount, True)
         End If
 
         ShowPosition()

@@ -112,7 +112,7 @@ Public Class MainFormTests
         Assert.Equal(12.5F, Chart.Get_Percent(3, 0))
         Assert.True(Single.IsNaN(Chart.Get_Percent(3, 1)))
         Assert.Equal(10.0F, Chart.Get_Percent(3, 2))
-        Assert.Equal("entered", Chart.Get_Data(3))
+        Assert.Equal("entered", Chart.GetItemText(3))
 
         Member(Of CheckBox)("checkSeries3").Checked = False
         Click("buttonSet_Click")
@@ -127,10 +127,10 @@ Public Class MainFormTests
         Click("buttonReset_Click")
 
         Assert.Equal("11", Position)
-        Assert.Throws(Of ArgumentOutOfRangeException)(Function() Chart.Get_Data(0))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Function() Chart.GetItemText(0))
         Tick(1)
         Assert.InRange(Chart.Get_Percent(0, 0), 39.0F, 61.0F)
-        Assert.Throws(Of ArgumentOutOfRangeException)(Function() Chart.Get_Data(1))
+        Assert.Throws(Of ArgumentOutOfRangeException)(Function() Chart.GetItemText(1))
     End Sub
 
     <Fact>
@@ -185,7 +185,7 @@ Public Class MainFormTests
         Member(Of TextBox)("textBox3").Text = "second"
         Click("buttonSet_Click")
         Dim first As Single = Chart.Get_Percent(0, 2)
-        Dim firstData As String = Chart.Get_Data(0)
+        Dim firstData As String = Chart.GetItemText(0)
         ' A culture whose decimal separator is the comma between values.
         System.Globalization.CultureInfo.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
 
@@ -194,13 +194,13 @@ Public Class MainFormTests
         Assert.True(CBool(Run("LoadPoints", dataPath)))
 
         Assert.Equal(first, Chart.Get_Percent(0, 2))
-        Assert.Equal(firstData, Chart.Get_Data(0))
+        Assert.Equal(firstData, Chart.GetItemText(0))
         Assert.Equal(-0.7F, Chart.Get_Percent(1, 0))
         Assert.True(Single.IsNaN(Chart.Get_Percent(1, 1)))
-        Assert.Equal("second", Chart.Get_Data(1))
+        Assert.Equal("second", Chart.GetItemText(1))
         ' The next point goes after the points read.
         Tick(1)
-        Assert.NotEmpty(Chart.Get_Data(2))
+        Assert.NotEmpty(Chart.GetItemText(2))
     End Sub
 
     <Theory>
@@ -220,7 +220,7 @@ Public Class MainFormTests
         Click("buttonPreview_Click")
         Dim table As DataGridView = Application.OpenForms.OfType(Of TableViewForm)().Single().Controls.OfType(Of DataGridView)().Single()
         Assert.Equal(3, table.Rows.Count)
-        Assert.Equal(Chart.Get_Data(2), table.Rows(2).Cells(0).Value)
+        Assert.Equal(Chart.GetItemText(2), table.Rows(2).Cells(0).Value)
 
         Check("radioButton3")
         Click("buttonPreview_Click")
