@@ -6,10 +6,10 @@ Public NotInheritable Class MainForm
     ''' This is the current random-walk position of each series. Both generators share it, and
     ''' buttonReset restores these starting values.
     ''' </summary>
-    Private lX_i1 As Single = 50
-    Private lY_i1 As Single
+    Private xValue As Single = 50
+    Private yValue As Single
 
-    Private lZ_i1 As Single = -50
+    Private zValue As Single = -50
 
     ''' <summary>
     ''' This is the next point index the timer writes. The generators advance it only after the
@@ -55,38 +55,38 @@ Public NotInheritable Class MainForm
             Dim dx As Single = CSng(Rand.Next(sign_x2, sign_x1) + Rand.NextDouble() - Rand.NextDouble())
             Dim dy As Single = CSng(Rand.Next(sign_y2, sign_y1) + Rand.NextDouble() - Rand.NextDouble())
             Dim dz As Single = CSng(Rand.Next(sign_z2, sign_z1) + Rand.NextDouble() - Rand.NextDouble())
-            lX_i1 += dx
-            lY_i1 += dy
-            lZ_i1 += dz
-            lX_i1 = CSng(Math.Round(lX_i1, 2))
-            lY_i1 = CSng(Math.Round(lY_i1, 2))
-            lZ_i1 = CSng(Math.Round(lZ_i1, 2))
+            xValue += dx
+            yValue += dy
+            zValue += dz
+            xValue = CSng(Math.Round(xValue, 2))
+            yValue = CSng(Math.Round(yValue, 2))
+            zValue = CSng(Math.Round(zValue, 2))
             ' Past ±70 the value is thrown back by 9 to 35 and the drift turns toward the other
             ' side. For example, 72.40 with a throw of 20 becomes 52.40, and sign_x1 becomes 7.
-            If lX_i1 <= -70.0F Then
-                lX_i1 += Rand.Next(9, 36)
+            If xValue <= -70.0F Then
+                xValue += Rand.Next(9, 36)
                 sign_x1 = 11
-            ElseIf 70.0F <= lX_i1 Then
-                lX_i1 -= Rand.Next(9, 36)
+            ElseIf 70.0F <= xValue Then
+                xValue -= Rand.Next(9, 36)
                 sign_x1 = 7
             End If
-            If lY_i1 <= -70.0F Then
-                lY_i1 += Rand.Next(9, 36)
+            If yValue <= -70.0F Then
+                yValue += Rand.Next(9, 36)
                 sign_y1 = 11
-            ElseIf 70.0F <= lY_i1 Then
-                lY_i1 -= Rand.Next(9, 36)
+            ElseIf 70.0F <= yValue Then
+                yValue -= Rand.Next(9, 36)
                 sign_y1 = 7
             End If
-            If lZ_i1 <= -70.0F Then
-                lZ_i1 += Rand.Next(9, 36)
+            If zValue <= -70.0F Then
+                zValue += Rand.Next(9, 36)
                 sign_z1 = 11
-            ElseIf 70.0F <= lZ_i1 Then
-                lZ_i1 -= Rand.Next(9, 36)
+            ElseIf 70.0F <= zValue Then
+                zValue -= Rand.Next(9, 36)
                 sign_z1 = 7
             End If
-            _MainGraph.Set_Percent(current_index, 0, lX_i1, False)
-            _MainGraph.Set_Percent(current_index, 1, lY_i1, False)
-            _MainGraph.Set_Percent(current_index, 2, lZ_i1, False)
+            _MainGraph.Set_Percent(current_index, 0, xValue, False)
+            _MainGraph.Set_Percent(current_index, 1, yValue, False)
+            _MainGraph.Set_Percent(current_index, 2, zValue, False)
             _MainGraph.SetItemText(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
             ' While this box is checked, the view follows the newest point. The first, previous
             ' and next buttons clear it so the next tick does not jump back.
@@ -106,35 +106,35 @@ Public NotInheritable Class MainForm
             Dim dx As Single = CSng(Rand.NextDouble() - Rand.NextDouble())
             Dim dy As Single = CSng(Rand.NextDouble() - Rand.NextDouble())
             Dim dz As Single = CSng(Rand.NextDouble() - Rand.NextDouble())
-            lX_i1 += dx * 0.1F
-            lY_i1 += dy * 0.1F
-            lZ_i1 += dz * 0.1F
+            xValue += dx * 0.1F
+            yValue += dy * 0.1F
+            zValue += dz * 0.1F
             ' Past ±0.7 the value is set back near the edge and moved inward by this tick's step.
             ' For example, 0.75 with dx 0.5 becomes 0.65. A leftover wide value such as 50 is
             ' pulled into this band in one tick.
-            If lX_i1 <= -0.7F Then
-                lX_i1 = -0.7F - dx * 0.1F
-            ElseIf 0.7F <= lX_i1 Then
-                lX_i1 = 0.7F - dx * 0.1F
+            If xValue <= -0.7F Then
+                xValue = -0.7F - dx * 0.1F
+            ElseIf 0.7F <= xValue Then
+                xValue = 0.7F - dx * 0.1F
             End If
-            If lY_i1 <= -0.7F Then
-                lY_i1 = -0.7F - dy * 0.1F
-            ElseIf 0.7F <= lY_i1 Then
-                lY_i1 = 0.7F - dy * 0.1F
+            If yValue <= -0.7F Then
+                yValue = -0.7F - dy * 0.1F
+            ElseIf 0.7F <= yValue Then
+                yValue = 0.7F - dy * 0.1F
             End If
-            If lZ_i1 <= -0.7F Then
-                lZ_i1 = -0.7F - dz * 0.1F
-            ElseIf 0.7F <= lZ_i1 Then
-                lZ_i1 = 0.7F - dz * 0.1F
+            If zValue <= -0.7F Then
+                zValue = -0.7F - dz * 0.1F
+            ElseIf 0.7F <= zValue Then
+                zValue = 0.7F - dz * 0.1F
             End If
             ' Rounding comes after the clamp here, while the wide walk rounds before its bounds
             ' check.
-            lX_i1 = CSng(Math.Round(lX_i1, 4))
-            lY_i1 = CSng(Math.Round(lY_i1, 4))
-            lZ_i1 = CSng(Math.Round(lZ_i1, 4))
-            _MainGraph.Set_Percent(current_index, 0, lX_i1, False)
-            _MainGraph.Set_Percent(current_index, 1, lY_i1, False)
-            _MainGraph.Set_Percent(current_index, 2, lZ_i1, False)
+            xValue = CSng(Math.Round(xValue, 4))
+            yValue = CSng(Math.Round(yValue, 4))
+            zValue = CSng(Math.Round(zValue, 4))
+            _MainGraph.Set_Percent(current_index, 0, xValue, False)
+            _MainGraph.Set_Percent(current_index, 1, yValue, False)
+            _MainGraph.Set_Percent(current_index, 2, zValue, False)
             _MainGraph.SetItemText(current_index, DateTime.Now.ToString(TextDecoder.Decode(-1203083970)), False)
             If checkBoxResetData.Checked Then
                 _MainGraph.Move_Last(False)
@@ -440,9 +440,9 @@ Public NotInheritable Class MainForm
         current_index = 0
         _MainGraph.Reset(True)
         ShowPosition()
-        lX_i1 = 50
-        lY_i1 = 0
-        lZ_i1 = -50
+        xValue = 50
+        yValue = 0
+        zValue = -50
     End Sub
 
     Private Sub buttonMoveFirst_Click(ByVal sender As Object, ByVal e As EventArgs) Handles buttonMoveFirst.Click
